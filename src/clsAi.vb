@@ -743,7 +743,7 @@ Public Class clsAi
     ''' </summary>
     Public Property [Type](ByVal Mode As enmTypeMode) As Byte
         Set(ByVal value As Byte)
-            With enmTypeMode
+            With Mode
                 If Mode = .Display Then
                     ' The spare display slots 1, 9, 13, 17, 24 and 28 are accepted here and map to
                     ' the first type of the following group, so 9 gives Cu_10. The getter never
@@ -807,7 +807,7 @@ Public Class clsAi
             End With
         End Set
         Get
-            With enmTypeMode
+            With Mode
                 If Mode = .Display Then
                     Select Case m_Type
                         Case enmAiType.NotUse

@@ -46,10 +46,10 @@ Public Class clsCtrlDi
             ' Only DirectNormal colours the value box; the other modes reset it, since an earlier
             ' channel may have coloured it.
             Select Case m_Di(clsDi.enmTypeMode.Direct)
-                Case clsDi.DiTypeMode.DirectNormal
+                Case clsDi.enmDiType.Status
                     m_txtCfg.Text = m_Di.Name
                     m_txtVal.BackColor = m_Di.ColorValue
-                Case clsDi.DiTypeMode.SharedNormal
+                Case clsDi.enmDiType.Counter
                     m_txtCfg.Text = m_Di.Name & " [" & m_Di.Unit & "]"
                     m_txtVal.BackColor = m_ColorDefaultValue
                 Case Else
@@ -65,7 +65,7 @@ Public Class clsCtrlDi
     ''' </summary>
     Public Sub RefreshDisplay()
         m_txtVal.Text = m_Di.ValueStr
-        If m_Di(clsDi.enmTypeMode.Direct) = clsDi.DiTypeMode.DirectNormal Then
+        If m_Di(clsDi.enmTypeMode.Direct) = clsDi.enmDiType.Status Then
             m_txtVal.BackColor = m_Di.ColorValue
         End If
     End Sub

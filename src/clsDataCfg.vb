@@ -17,7 +17,7 @@ Public Class clsDataCfg
 #End Region
 
 #Region "Variable private shared"
-    Public Shared ReadOnly UsbKey As String
+    Public Shared ReadOnly UsbKey As String = "SYSTEM\CurrentControlSet\Enum\USB\VID_FFFF&PID_0028"
 
 #End Region
 
@@ -28,6 +28,41 @@ Public Class clsDataCfg
     ''' </summary>
     Shared Sub New()
         s_MinDate = New Date(1900, 1, 1, 0, 0, 0)
+    End Sub
+    ''' <summary>
+    ''' The module's 4 analog and 2 digital inputs, 6 tag numbers, 24 appointment times and four
+    ''' schedulers; addresses 0.0.0.0, strings empty.
+    ''' </summary>
+    Public Sub New()
+        f_Cul = Globalization.CultureInfo.InvariantCulture
+        m_Ais = New List(Of clsAi)
+        For i As Byte = 0 To 3
+            m_Ais.Add(New clsAi(i, Me))
+        Next
+        m_Dis = New List(Of clsDi)
+        For i As Byte = 0 To 1
+            m_Dis.Add(New clsDi(i, Me))
+        Next
+        m_AiRefreshs = New List(Of clsAi)
+        m_DiRefreshs = New List(Of clsDi)
+        m_TagNumbers = New List(Of Byte)(New Byte(5) {})
+        m_ValidTmNums = New List(Of Date)
+        For i As Integer = 1 To 24
+            m_ValidTmNums.Add(s_MinDate)
+        Next
+        m_MacAddress = New Byte(5) {}
+        m_LocalIP = New Byte(3) {} : m_DefaultGateway = New Byte(3) {} : m_Netmask = New Byte(3) {}
+        m_PrimaryDNSServer = New Byte(3) {} : m_SecondaryDNSServer = New Byte(3) {} : m_RemoteIP = New Byte(3) {}
+        m_LocalIPSta = New Byte(3) {} : m_DefaultGatewaySta = New Byte(3) {} : m_NetmaskSta = New Byte(3) {}
+        m_PrimaryDNSServerSta = New Byte(3) {} : m_SecondaryDNSServerSta = New Byte(3) {}
+        m_ScdAverageAi = New clsScheduler
+        m_ScdRecord = New clsScheduler
+        m_ScdUpload = New clsScheduler
+        m_ScdSyncTime = New clsScheduler
+        m_Version = "" : m_SerialNumber = "" : m_LocalHostName = ""
+        m_DatabasePath = "" : m_DeviceName = "" : m_GroupName = "" : m_GroupKey = "" : m_TableName = ""
+        m_UploadDataScript = "" : m_StepTestScript = "" : m_SyncTimeScript = "" : m_FutureAppScript = ""
+        m_RemoteHostName = ""
     End Sub
 #End Region
 
@@ -1955,6 +1990,7 @@ Public Class clsDataCfg
                 .GroupName = Me.ReadTag(Me.EditArr(arrtag, 2, "GroupName"))
                 .GroupKey = Me.ReadTag(Me.EditArr(arrtag, 2, "GroupKey"))
                 .TableName = Me.ReadTag(Me.EditArr(arrtag, 2, "TableName"))
+                .AutoTableName = Byte.Parse(Me.ReadTag(Me.EditArr(arrtag, 2, "AutoTableName")))
             End With
 
             With Me
@@ -2554,7 +2590,7 @@ Public Class clsDataCfg
             i = i + 32
 
             For j = 0 To 5
-                arrTmp(a) = CType(BytToHex(Me.TagNumbers(j)), Byte)
+                arrTmp(a) = Me.TagNumbers(j)
                 a = a + 1
                 i = i + 1
             Next
@@ -2902,13 +2938,14 @@ Public Class clsDataCfg
                 ifsIn.Read(arrTmp, 0, 64)
                 i = 0
                 With ctrlAi
+                    ' Type first: setting it resets the channel's other fields to the type's defaults.
+                    .Type(clsAi.enmTypeMode.Module_) = arrTmp(29)
                     .Name = Func.ToStr(arrTmp, i, 16)
                     i = i + 16
                     .Unit = Func.ToStr(arrTmp, i, 12)
                     i = i + 12
                     .Point = arrTmp(i)
                     i = i + 1
-                    .Type(clsAi.enmTypeMode.Module_) = arrTmp(i)
                     i = i + 1
                     If arrTmp(i) = 1 Then
                         .Enable = True

@@ -228,7 +228,7 @@ Public Class clsDi
     ''' Mode only appears in the error text. An out-of-range get shows a message and returns 0. An
     ''' out-of-range set shows a message and keeps the old type.
     ''' </summary>
-    Property Type(ByVal Mode As enmTypeMode) As Byte
+    Default Property Type(ByVal Mode As enmTypeMode) As Byte
         Get
             If (m_Type >= enmDiType.NotUse And m_Type <= enmDiType.Status) Then Return m_Type Else MessageBox.Show("Error! Property Di.Type : Get value (" & Mode.ToString & "Mode) Out Of Range.", strErrTitle, MessageBoxButtons.OK)
             Return 0

@@ -26,19 +26,19 @@ Public Class clsMsgTest
             Console.WriteLine("Invoke!!! : " & StrPack)
             ' Invoke runs on the form's UI thread and waits for it to finish, so the step advances
             ' only after the display updates.
-            m_frmMain.Invoke(New frmMain.RfhStepTestDelegate(AddressOf m_frmMain.threadRfhStepTest), m_inxStep)
+            m_frmMain.Invoke(New frmMain.RfhStepTestDelegate(AddressOf m_frmMain.RfhStepTest), m_inxStep)
             m_inxStep += 1
         ElseIf StrPack.Contains("+CL28: END OF ") Then
             Console.WriteLine("Invoke!!! : " & StrPack)
             ' An out-of-order finish is shifted past the normal steps. For example, while step 3
             ' is expected, 3 + 7 = 10 is sent.
-            m_frmMain.Invoke(New frmMain.RfhStepTestDelegate(AddressOf m_frmMain.threadRfhStepTest), m_inxStep + colTxtTest.Count)
+            m_frmMain.Invoke(New frmMain.RfhStepTestDelegate(AddressOf m_frmMain.RfhStepTest), m_inxStep + colTxtTest.Count)
         ElseIf StrPack.Contains("+CL28: NO RECORD TO UPLOAD") Then
             Console.WriteLine("Invoke!!! : " & StrPack)
-            m_frmMain.Invoke(New frmMain.RfhStepTestDelegate(AddressOf m_frmMain.threadRfhStepTest), 12)
+            m_frmMain.Invoke(New frmMain.RfhStepTestDelegate(AddressOf m_frmMain.RfhStepTest), 12)
         ElseIf StrPack.Contains("+CL28: MODULE IS UPLOADING, ") Then
             Console.WriteLine("Invoke!!! : " & StrPack)
-            m_frmMain.Invoke(New frmMain.RfhStepTestDelegate(AddressOf m_frmMain.threadRfhStepTest), 12)
+            m_frmMain.Invoke(New frmMain.RfhStepTestDelegate(AddressOf m_frmMain.RfhStepTest), 12)
         End If
 
     End Sub

@@ -143,7 +143,7 @@ Public Class clsScheduler
     ''' <summary>
     ''' The index is a bit position and must be 0 to 7; CByte of 2 ^ 8 or more throws.
     ''' </summary>
-    Public Property DayOfWork(ByVal index As Integer) As Boolean
+    Default Public Property Item(ByVal index As Integer) As Boolean
         Get
             If (m_DayOfWork And CByte(2 ^ index)) = CByte(2 ^ index) Then
                 Return True

@@ -2,7 +2,7 @@ Option Explicit On
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
     'Declare Variables------------------------------------------------------------------
-    Dim timeOutFlag As Boolean = False
+    Public timeOutFlag As Boolean = False
     'Configuration---------------------------------------------------------------------- 
     Dim intTmrDispDelayNow As Integer = -1
     Dim InitialFileHelp As String = "CL28 Utility.pdf"

@@ -8,6 +8,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Public Shared ReadOnly ProgramName As String
+    Public Shared ReadOnly ProgramVersion As String = My.Application.Info.Version.ToString
 
 #Region "Variants and Controls Dynamic"
 #End Region
@@ -70,7 +71,7 @@ Partial Public Class frmMain
                 End With
 
                 'TimeSyncTime
-                idx = 0 : For Each En As CheckBox In chkEnRecs : dataCfg(idx) = En.Checked : idx += 1 : Next
+                idx = 0 : For Each En As CheckBox In chkEnRecs : dataCfg.CtrlAppointLst(idx) = En.Checked : idx += 1 : Next
 
                 idx = 0 : For Each dtpa As DateTimePicker In dtpTmRecs
                     .ValidTmNums(idx) = dtpa.Value : idx += 1
@@ -169,7 +170,7 @@ Partial Public Class frmMain
         With dataCfg
             'TabSyncTime
             idx = 0
-            For Each En As CheckBox In chkEnRecs : En.Checked = dataCfg(idx) : idx += 1 : Next
+            For Each En As CheckBox In chkEnRecs : En.Checked = dataCfg.CtrlAppointLst(idx) : idx += 1 : Next
             idx = 0
             For Each dtpa As DateTimePicker In dtpTmRecs
                 dtpa.Value = dtpTm1.MinDate + .ValidTmNums(idx).TimeOfDay

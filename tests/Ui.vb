@@ -1,0 +1,60 @@
+''' <summary>
+''' Runs test code on one STA thread with a message loop, the thread that owns the program's
+''' default form instances (My.Forms keeps one set per thread).
+''' </summary>
+Friend Module Ui
+    Private ReadOnly m_Ready As New Threading.ManualResetEvent(False)
+    Private m_Control As Control
+
+    Private Sub Start()
+        Dim thd As New Threading.Thread(Sub()
+                                            m_Control = New Control
+                                            m_Control.CreateControl()
+                                            m_Ready.Set()
+                                            Application.Run()
+                                        End Sub)
+        thd.SetApartmentState(Threading.ApartmentState.STA)
+        thd.IsBackground = True
+        thd.Start()
+        m_Ready.WaitOne()
+    End Sub
+
+    Public Sub Run(ByVal work As Action)
+        SyncLock m_Ready
+            If m_Control Is Nothing Then Start()
+        End SyncLock
+        Dim err As Exception = Nothing
+        m_Control.Invoke(New Action(Sub()
+                                        Try
+                                            work()
+                                        Catch ex As Exception
+                                            err = ex
+                                        End Try
+                                    End Sub))
+        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' The program's main window, shown once so that its Load has run.
+    ''' </summary>
+    Public ReadOnly Property Main() As frmMain
+        Get
+            Dim frm As frmMain = Global.CL28.My.MyProject.Forms.frmMain
+            If Not frm.Visible Then frm.Show()
+            Return frm
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Keeps the message loop going until the condition holds or the time runs out.
+    ''' </summary>
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal ms As Integer = 10000) As Boolean
+        Dim sw As Stopwatch = Stopwatch.StartNew
+        While Not condition()
+            If sw.ElapsedMilliseconds > ms Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Return True
+    End Function
+End Module
