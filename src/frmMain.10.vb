@@ -25,7 +25,7 @@ Partial Public Class frmMain
 
 #Region "Tab Basic Config"
 
-    Private Sub chkAutoName_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkAutoName_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAutoName.CheckedChanged
         If chkAutoName.Checked Then
             txtTableName.Enabled = False
             ' The automatic name is this fixed prefix plus the serial number, so serial 1234 gives
@@ -393,7 +393,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub cmbSynData_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbSynData_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSynData.SelectedIndexChanged
         If cmbSynData.SelectedIndex = 0 Then 'Create New Database
             pnlCreate.Visible = True
             chkRemain.Visible = False
@@ -406,17 +406,17 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub radNewTab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub radNewTab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radNewTab.CheckedChanged
         chkBackup.Enabled = radNewTab.Checked
     End Sub
 
-    Private Sub txtTableName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTableName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTableName.TextChanged
         If chkAutoName.Checked = False Then
             lblTabName.Text = txtTableName.Text
         End If
     End Sub
 
-    Private Sub btnClrRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClrRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClrRec.Click
         Dim RecStatus As String
         Dim CMDClear As String = ""
         Dim StaClear As String = ""
@@ -465,7 +465,7 @@ Partial Public Class frmMain
 
     '-------- Setup Logger -------
 
-    Private Sub btnRdLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRdLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRdLog.Click
         Dim RecStatus As String
         Dim CMDRead As String = ""
         Dim StaRead As String = ""
@@ -614,7 +614,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnClrLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClrLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClrLog.Click
         Dim RecStatus As String
         Dim CMDClear As String = ""
         Dim StaClear As String = ""
@@ -653,7 +653,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tsmiExport_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub tsmiExport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmiExport.Click
         Cursor = Cursors.WaitCursor
         EnableFrm(False)
         Try
@@ -681,7 +681,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub tsmiImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiImport.Click
         Cursor = Cursors.WaitCursor
         EnableFrm(False)
         Try
@@ -711,7 +711,7 @@ Partial Public Class frmMain
         mClientCnt = 0
     End Sub
 
-    Private Sub tsmRemote_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub tsmRemote_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmRemote.Click
         Dim cli As Client = Nothing
         Dim port As Decimal = nudRemPort.Value
 

@@ -46,6 +46,28 @@ Friend Module Ui
     End Property
 
     ''' <summary>
+    ''' Calls a private member of the program, as the control or menu that it handles would.
+    ''' </summary>
+    Public Function Invoke(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Try
+            Return target.GetType.GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, args)
+        Catch ex As Reflection.TargetInvocationException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' A private field of the program; a WithEvents field is a property.
+    ''' </summary>
+    Public Function Field(Of T)(ByVal target As Object, ByVal name As String) As T
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim fld As Reflection.FieldInfo = target.GetType.GetField(name, flags)
+        If fld IsNot Nothing Then Return CType(fld.GetValue(target), T)
+        Return CType(target.GetType.GetProperty(name, flags).GetValue(target), T)
+    End Function
+
+    ''' <summary>
     ''' Keeps the message loop going until the condition holds or the time runs out.
     ''' </summary>
     Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal ms As Integer = 10000) As Boolean
