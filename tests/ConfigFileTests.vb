@@ -4,6 +4,7 @@
 ''' A configuration goes to a file and back into a fresh clsDataCfg, as File > Save/Open and
 ''' Export/Import Hex do.
 ''' </summary>
+<Collection("Ui")>
 Public Class ConfigFileTests
     ''' <summary>
     ''' Fills every field that a file keeps, with values away from the defaults.

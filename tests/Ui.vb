@@ -5,18 +5,28 @@
 Friend Module Ui
     Private ReadOnly m_Ready As New Threading.ManualResetEvent(False)
     Private m_Control As Control
+    Private m_Thread As Threading.Thread
 
     Private Sub Start()
-        Dim thd As New Threading.Thread(Sub()
+        m_Thread = New Threading.Thread(Sub()
                                             m_Control = New Control
                                             m_Control.CreateControl()
                                             m_Ready.Set()
                                             Application.Run()
                                         End Sub)
-        thd.SetApartmentState(Threading.ApartmentState.STA)
-        thd.IsBackground = True
-        thd.Start()
+        m_Thread.SetApartmentState(Threading.ApartmentState.STA)
+        m_Thread.IsBackground = True
+        m_Thread.Start()
         m_Ready.WaitOne()
+    End Sub
+
+    ''' <summary>
+    ''' Ends the message loop, so that the runner's exit finds no window thread to abort.
+    ''' </summary>
+    Public Sub [Stop]()
+        If m_Control Is Nothing Then Return
+        m_Control.Invoke(New Action(AddressOf Application.ExitThread))
+        m_Thread.Join()
     End Sub
 
     Public Sub Run(ByVal work As Action)
@@ -80,3 +90,20 @@ Friend Module Ui
         Return True
     End Function
 End Module
+
+''' <summary>
+''' Puts every test class that uses the window thread in one collection, which stops the thread
+''' after its last test.
+''' </summary>
+<CollectionDefinition("Ui")>
+Public Class UiCollection
+    Implements ICollectionFixture(Of UiFixture)
+End Class
+
+Public Class UiFixture
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Stop()
+    End Sub
+End Class

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Jobs of the main window that need no module, run through the window's own handlers.
 ''' </summary>
+<Collection("Ui")>
 Public Class WindowTests
     <Fact>
     Public Sub StartShowsTheChannelTree()
