@@ -428,20 +428,19 @@ Public Class clsAi
         If answDisp = "" Then
             Return False
         End If
-        ' Byte offset k of the channel block is read at hex character 1 + (k - 2) * 2, with two
-        ' characters per byte. So the type byte at offset 29 starts at character 55. These offsets
-        ' must stay equal to the layout WrBeforeCal writes.
-        AiType = Func.HexSubByte(answDisp, 1 + (29 - 2) * 2, 1)
-        Point = Func.HexSubByte(answDisp, 1 + (28 - 2) * 2, 1)
-        Ena = Func.HexSubBoolean(answDisp, 1 + (30 - 2) * 2, 1)
-        MaxIn = Func.HexSubSng(answDisp, 1 + (32 - 2) * 2, 4)
-        MinIn = Func.HexSubSng(answDisp, 1 + (36 - 2) * 2, 4)
-        MaxScal = Func.HexSubSng(answDisp, 1 + (40 - 2) * 2, 4)
-        MinScal = Func.HexSubSng(answDisp, 1 + (44 - 2) * 2, 4)
-        Span = Func.HexSubSng(answDisp, 1 + (52 - 2) * 2, 4)
-        Zero = Func.HexSubSng(answDisp, 1 + (56 - 2) * 2, 4)
-        Bias = Func.HexSubSng(answDisp, 1 + (60 - 2) * 2, 4)
-        Rter = Func.HexSubSng(answDisp, 1 + (48 - 2) * 2, 4)
+        ' The readers take the byte offset k of the channel block, as everywhere else. These
+        ' offsets must stay equal to the layout WrBeforeCal writes.
+        AiType = Func.HexSubByte(answDisp, 29, 1)
+        Point = Func.HexSubByte(answDisp, 28, 1)
+        Ena = Func.HexSubBoolean(answDisp, 30, 1)
+        MaxIn = Func.HexSubSng(answDisp, 32, 4)
+        MinIn = Func.HexSubSng(answDisp, 36, 4)
+        MaxScal = Func.HexSubSng(answDisp, 40, 4)
+        MinScal = Func.HexSubSng(answDisp, 44, 4)
+        Span = Func.HexSubSng(answDisp, 52, 4)
+        Zero = Func.HexSubSng(answDisp, 56, 4)
+        Bias = Func.HexSubSng(answDisp, 60, 4)
+        Rter = Func.HexSubSng(answDisp, 48, 4)
 
         With Me
             ' Only span, zero and bias are compared here; the rest of the block is ignored.

@@ -445,7 +445,7 @@ Public Class clsDataCfg
             End If
 
             ' The 4-byte mask followed by 24 packed times, 4 + 24 × 2 = 52 bytes. ReadModuleConfig
-            ' finds them at offsets 48 and 52 of its scheduler reply.
+            ' finds them at offsets 72 and 76 of its scheduler reply.
             strValue = IntToHex(CtrlAppointLst)
             For i = 0 To 23
                 strValue = strValue & UShortToHex(Me.ushtValidTmNums(i))
@@ -676,12 +676,12 @@ Public Class clsDataCfg
                 .intStopTime = HexSubInt(strRespond, 44, 4)
             End With
 
-            ' The same reply carries the mask at offset 48 and the 24 times at 52 + 2 × index,
-            ' after the four 12-byte scheduler records.
-            Me.CtrlAppointLst = HexSubInt(strRespond, 48, 4) 'Doc khai bao thoi gian
+            ' The same reply carries the mask at offset 72 (0x0948) and the 24 times at 76 + 2 ×
+            ' index, after the four 12-byte scheduler records and 24 unused bytes.
+            Me.CtrlAppointLst = HexSubInt(strRespond, 72, 4) 'Doc khai bao thoi gian
 
             For i = 0 To 23
-                Me.ushtValidTmNums(i) = HexSubUShort(strRespond, 52 + i * 2, 2)
+                Me.ushtValidTmNums(i) = HexSubUShort(strRespond, 76 + i * 2, 2)
             Next
 
             myFrmTransfer.pgbStatus.PerformStep()

@@ -25,8 +25,8 @@ Friend Module Ui
     ''' </summary>
     Public Sub [Stop]()
         If m_Control Is Nothing Then Return
-        m_Control.Invoke(New Action(AddressOf Application.ExitThread))
-        m_Thread.Join()
+        m_Control.BeginInvoke(New Action(AddressOf Application.ExitThread))
+        m_Thread.Join(10000)
     End Sub
 
     Public Sub Run(ByVal work As Action)
@@ -34,13 +34,14 @@ Friend Module Ui
             If m_Control Is Nothing Then Start()
         End SyncLock
         Dim err As Exception = Nothing
-        m_Control.Invoke(New Action(Sub()
-                                        Try
-                                            work()
-                                        Catch ex As Exception
-                                            err = ex
-                                        End Try
-                                    End Sub))
+        Dim ar As IAsyncResult = m_Control.BeginInvoke(New Action(Sub()
+                                                                      Try
+                                                                          work()
+                                                                      Catch ex As Exception
+                                                                          err = ex
+                                                                      End Try
+                                                                  End Sub))
+        If Not ar.AsyncWaitHandle.WaitOne(180000) Then Throw New TimeoutException("The window thread did not come back; a dialog may be open.")
         If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
@@ -75,6 +76,19 @@ Friend Module Ui
         Dim fld As Reflection.FieldInfo = target.GetType.GetField(name, flags)
         If fld IsNot Nothing Then Return CType(fld.GetValue(target), T)
         Return CType(target.GetType.GetProperty(name, flags).GetValue(target), T)
+    End Function
+
+    ''' <summary>
+    ''' Opens the module's port the way Connect does, past its dialogs.
+    ''' </summary>
+    Public Function Connect() As frmMain
+        Dim frm As frmMain = Main
+        If Not frm.SerialPort1.IsOpen Then
+            clsDataCfg.TmOut = Integer.Parse(frm.tsptxtTmOut.Text)
+            Assert.True(CBool(Invoke(frm, "OpenPortUSB")))
+            frm.DisplayConON(True)
+        End If
+        Return frm
     End Function
 
     ''' <summary>

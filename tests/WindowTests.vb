@@ -8,7 +8,7 @@ Public Class WindowTests
         Ui.Run(Sub()
                    Dim frm As frmMain = Ui.Main
                    Assert.Equal({"Ai1", "Ai2", "Ai3", "Ai4", "Di1", "Di2"}, frm.trvIO.Nodes.Cast(Of TreeNode).Select(Function(n) n.Name).ToArray)
-                   Assert.Equal("Name : ", frm.trvIO.Nodes("Ai1").Nodes("Ai1.Name").Text)
+                   Assert.Equal("Name : " & frm.dataCfg.Ais(0).Name, frm.trvIO.Nodes("Ai1").Nodes("Ai1.Name").Text)
                    Assert.False(frm.tbcMain.TabPages.ContainsKey("tbpDebug"))
                End Sub)
     End Sub

@@ -1,0 +1,131 @@
+''' <summary>
+''' Connect, Read, Write and Reboot against the module stand-in, through the program's own code
+''' past each handler's dialogs.
+''' </summary>
+<Collection("Ui")>
+Public Class ModuleTests
+    Private Const DlmRead As String = clsDataCfg.DlmRead
+
+    ''' <summary>
+    ''' Reboot's and Write's restart: the port closes while the module restarts, then reopens.
+    ''' </summary>
+    Friend Shared Sub Restart(ByVal frm As frmMain)
+        Assert.Equal(DlmRead, frm.SendCommand("WS+REST", -1, DlmRead, vbCr))
+        frm.SerialPort1.Close()
+        frm.Delay(5000, True)
+        frm.SerialPort1.Open()
+    End Sub
+
+    <Fact>
+    Public Sub ConnectFindsTheModuleThroughTheRegistryAndReadsIt()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.Main
+                   If frm.tsbCon.Text = "Disconnect" Then Ui.Invoke(frm, "tsbCon_Click", frm.tsbCon, EventArgs.Empty)
+                   Assert.False(frm.SerialPort1.IsOpen)
+                   clsDataCfg.TmOut = Integer.Parse(frm.tsptxtTmOut.Text)
+                   Assert.True(CBool(Ui.Invoke(frm, "OpenPortUSB")))
+                   frm.DisplayConON(True)
+                   Assert.Equal("/tmp/cl28/ttyCL28", frm.SerialPort1.PortName)
+                   Assert.Equal("1.00", frm.dataCfg.Version)
+                   Assert.Equal(New Byte() {2, 0, 0, 0, &H28, 1}, frm.dataCfg.MacAddressBytArr)
+                   Assert.True(frm.dataCfg.ReadModuleConfig())
+                   Assert.True(frm.RefreshControl())
+                   Assert.Equal("Disconnect", frm.tsbCon.Text) : Assert.True(frm.tsmiWrite.Enabled)
+                   Assert.Equal(clsAi.enmAiType._4q20mA, CType(frm.dataCfg.Ais(0).Type(clsAi.enmTypeMode.Direct), clsAi.enmAiType))
+                   Ui.Invoke(frm, "tsbCon_Click", frm.tsbCon, EventArgs.Empty)
+                   Assert.False(frm.SerialPort1.IsOpen) : Assert.Equal("Connect", frm.tsbCon.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReadModuleShowsTheModuleRegisters()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.Connect()
+                   Assert.Equal("OK", frm.SendCommand("W", "00800010" & Func.StrToHex("readme", 16)))
+                   Ui.Invoke(frm, "tsmiRead_Click", frm.tsmiRead, EventArgs.Empty)
+                   Assert.Equal("readme", frm.txtLocalHostName.Text)
+                   Assert.Equal("Ai1", frm.txtNameAi1.Text)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Write Module: records cleared, the nine blocks, save, restart, and the window read back.
+    ''' </summary>
+    <Fact>
+    Public Sub WrittenConfigurationReadsBackAfterRestart()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.Connect()
+                   Dim resp As String = frm.SendCommand("WS+BINFL=?", 1000, DlmRead, vbCr)
+                   Assert.StartsWith("+BINFL: ", resp)
+                   Dim count As String = resp.Substring(8, resp.IndexOf(DlmRead) - 8)
+                   Assert.Equal(DlmRead, frm.SendCommand("WS+BINFM=" & count, 1000, DlmRead, vbCr))
+
+                   Dim dtpRecInv As DateTimePicker = Ui.Field(Of DateTimePicker)(frm, "dtpRecInv")
+                   frm.txtLocalHostName.Text = "plant7"
+                   frm.radOffDhcp.Checked = True : frm.ipdIP.Text = "10.0.0.7" : frm.ipdNet.Text = "255.255.255.0" : frm.ipdDefg.Text = "10.0.0.254"
+                   frm.txtDevName.Text = "north" : frm.txtGroupName.Text = "plant" : frm.txtGroupKey.Text = "k1"
+                   frm.chkAutoName.Checked = False : frm.txtTableName.Text = "log1"
+                   frm.txtRemoteHostName.Text = "host.invalid" : frm.txtDatabasePath.Text = "/db" : frm.nudRemPort.Value = 8080
+                   frm.cmbRecMode.SelectedIndex = 1 : dtpRecInv.Value = dtpRecInv.MinDate.AddSeconds(90) : frm.chkMonRec.Checked = True
+                   frm.chkEnb3.Checked = True : frm.dtpTm3.Value = frm.dtpTm3.MinDate.AddHours(7).AddMinutes(30)
+                   frm.nudTgNum2.Value = 42
+                   frm.txtNameAi1.Text = "Tank"
+                   Ui.Invoke(frm, "txtNameAis_LostFocus", frm.txtNameAi1, EventArgs.Empty)
+                   Assert.True(CBool(Ui.Invoke(frm, "SaveFrmControl")))
+                   Assert.True(frm.dataCfg.WriteModuleConfig())
+                   Assert.True(frm.dataCfg.Ais.All(Function(ai) ai.IsSameAi(False)))
+                   Assert.True(frm.dataCfg.Ais.All(Function(ai) ai.IsSameAi(True)))
+                   Assert.Equal(DlmRead, frm.SendCommand("WS+SVCFG", -1, DlmRead, vbCr))
+                   Restart(frm)
+
+                   frm.txtLocalHostName.Text = "other" : frm.radOnDhcp.Checked = True : frm.txtDevName.Text = ""
+                   frm.nudRemPort.Value = 1 : frm.cmbRecMode.SelectedIndex = 0 : frm.chkEnb3.Checked = False : frm.nudTgNum2.Value = 0
+                   Assert.True(CBool(Ui.Invoke(frm, "SaveFrmControl")))
+                   Ui.Invoke(frm, "tsmiRead_Click", frm.tsmiRead, EventArgs.Empty)
+
+                   Assert.Equal("plant7", frm.txtLocalHostName.Text)
+                   Assert.True(frm.radOffDhcp.Checked) : Assert.Equal("10.0.0.7", frm.ipdIP.Text)
+                   Assert.Equal("255.255.255.0", frm.ipdNet.Text) : Assert.Equal("10.0.0.254", frm.ipdDefg.Text)
+                   Assert.Equal("north", frm.txtDevName.Text) : Assert.Equal("plant", frm.txtGroupName.Text) : Assert.Equal("k1", frm.txtGroupKey.Text)
+                   Assert.False(frm.chkAutoName.Checked) : Assert.Equal("log1", frm.txtTableName.Text)
+                   Assert.Equal("host.invalid", frm.txtRemoteHostName.Text) : Assert.Equal("/db", frm.txtDatabasePath.Text) : Assert.Equal(8080D, frm.nudRemPort.Value)
+                   Assert.Equal(1, frm.cmbRecMode.SelectedIndex) : Assert.Equal(90, CInt(dtpRecInv.Value.TimeOfDay.TotalSeconds)) : Assert.True(frm.chkMonRec.Checked)
+                   Assert.True(frm.chkEnb3.Checked) : Assert.Equal(New TimeSpan(7, 30, 0), frm.dtpTm3.Value.TimeOfDay)
+                   Assert.Equal(42D, frm.nudTgNum2.Value)
+                   Assert.Equal("Tank", frm.txtNameAi1.Text)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' IsSameAi compares the module's block with the channel: any field for Calibration, only
+    ''' span, zero and bias for Write.
+    ''' </summary>
+    <Fact>
+    Public Sub IsSameAiComparesTheModuleBlock()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.Connect()
+                   Dim ai As clsAi = frm.dataCfg.Ais(1)
+                   Assert.True(ai.WrBeforeCal())
+                   Assert.True(ai.IsSameAi(False))
+                   ai.MaxScal += 1
+                   Assert.False(ai.IsSameAi(False)) : Assert.True(ai.IsSameAi(True))
+                   ai.Bias += 1
+                   Assert.False(ai.IsSameAi(True))
+                   Assert.True(ai.WrBeforeCal())
+                   Assert.True(ai.IsSameAi(False))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RebootLosesWhatWasNotSaved()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.Connect()
+                   Assert.True(frm.dataCfg.ReadModuleConfig())
+                   Dim saved As String = frm.dataCfg.LocalHostName
+                   Assert.Equal("OK", frm.SendCommand("W", "00800010" & Func.StrToHex("unsaved", 16)))
+                   Restart(frm)
+                   Ui.Invoke(frm, "tsmiRead_Click", frm.tsmiRead, EventArgs.Empty)
+                   Assert.Equal(saved, frm.txtLocalHostName.Text)
+               End Sub)
+    End Sub
+End Class
