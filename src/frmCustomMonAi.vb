@@ -11,8 +11,9 @@ Public Class frmCustomMonAi
     End Sub
 
     Private Sub frmCustomMonAi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim lviAvaLst As New ListView.ListViewItemCollection(lsvAva)
-        Dim lviCurLst As New ListView.ListViewItemCollection(lsvCur)
+        ' The lists' own item collections: under Mono a new ListViewItemCollection is not the list's.
+        Dim lviAvaLst As ListView.ListViewItemCollection = lsvAva.Items
+        Dim lviCurLst As ListView.ListViewItemCollection = lsvCur.Items
         For Each ai As clsAi In frmMain.dataCfg.AiRefreshs
             Dim lvi As New ListViewItem(ai.BaseNameShow, 0)
             lviCurLst.Add(lvi)

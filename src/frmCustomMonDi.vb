@@ -15,8 +15,9 @@ Public Class frmCustomMonDi
 
     Private Sub frmCustomMonDi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim lviNew As ListViewItem
-        Dim lviAva As ListView.ListViewItemCollection = New Windows.Forms.ListView.ListViewItemCollection(lsvAva)
-        Dim lviCur As ListView.ListViewItemCollection = New Windows.Forms.ListView.ListViewItemCollection(lsvCur)
+        ' The lists' own item collections: under Mono a new ListViewItemCollection is not the list's.
+        Dim lviAva As ListView.ListViewItemCollection = lsvAva.Items
+        Dim lviCur As ListView.ListViewItemCollection = lsvCur.Items
 
         For Each di As clsDi In frmMain.dataCfg.DiRefreshs
             lviNew = New ListViewItem(di.BaseNameShow, 0)

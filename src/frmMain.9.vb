@@ -455,7 +455,7 @@ OUT:
         End Try
     End Sub
 
-    Private Sub tsmiLdData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLdData.Click
+    Private Sub tsmiLdData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLdData.Click, btnSvRec.Click
         Cursor = Cursors.WaitCursor
         EnableFrm(False)
         Try

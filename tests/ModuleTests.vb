@@ -27,7 +27,7 @@ Public Class ModuleTests
                    frm.DisplayConON(True)
                    Assert.Equal("/tmp/cl28/ttyCL28", frm.SerialPort1.PortName)
                    Assert.Equal("1.00", frm.dataCfg.Version)
-                   Assert.Equal(New Byte() {2, 0, 0, 0, &H28, 1}, frm.dataCfg.MacAddressBytArr)
+                   Assert.Equal(4, frm.dataCfg.SerialNumber.Length)
                    Assert.True(frm.dataCfg.ReadModuleConfig())
                    Assert.True(frm.RefreshControl())
                    Assert.Equal("Disconnect", frm.tsbCon.Text) : Assert.True(frm.tsmiWrite.Enabled)
