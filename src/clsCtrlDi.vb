@@ -1,5 +1,5 @@
 ''' <summary>
-''' Works like the analog control, but also colours the value box for DirectNormal channels.
+''' Works like the analog control, but also colours the value box for Status channels.
 ''' </summary>
 Public Class clsCtrlDi
     Private m_ColorDefaultValue As System.Drawing.Color
@@ -43,7 +43,7 @@ Public Class clsCtrlDi
         Else
             m_txtHead.Text = "DI " & m_Di.OrderShowStr & " [" & m_Di.TypeStr & "]"
 
-            ' Only DirectNormal colours the value box; the other modes reset it, since an earlier
+            ' Only a Status channel colours the value box; the other modes reset it, since an earlier
             ' channel may have coloured it.
             Select Case m_Di(clsDi.enmTypeMode.Direct)
                 Case clsDi.enmDiType.Status
@@ -61,7 +61,7 @@ Public Class clsCtrlDi
 
     End Sub
     ''' <summary>
-    ''' Needs Refer set, as Nothing is not checked here; the colour changes only for DirectNormal.
+    ''' Needs Refer set, as Nothing is not checked here; the colour changes only for Status.
     ''' </summary>
     Public Sub RefreshDisplay()
         m_txtVal.Text = m_Di.ValueStr
