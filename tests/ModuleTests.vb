@@ -66,7 +66,7 @@ Public Class ModuleTests
                    frm.txtDevName.Text = "north" : frm.txtGroupName.Text = "plant" : frm.txtGroupKey.Text = "k1"
                    frm.chkAutoName.Checked = False : frm.txtTableName.Text = "log1"
                    frm.txtRemoteHostName.Text = "host.invalid" : frm.txtDatabasePath.Text = "/db" : frm.nudRemPort.Value = 8080
-                   frm.cmbRecMode.SelectedIndex = 1 : dtpRecInv.Value = dtpRecInv.MinDate.AddSeconds(90) : frm.chkMonRec.Checked = True
+                   frm.cmbRecMode.SelectedIndex = 1 : dtpRecInv.Value = dtpRecInv.MinDate.AddSeconds(12) : frm.chkMonRec.Checked = True
                    frm.chkEnb3.Checked = True : frm.dtpTm3.Value = frm.dtpTm3.MinDate.AddHours(7).AddMinutes(30)
                    frm.nudTgNum2.Value = 42
                    frm.txtNameAi1.Text = "Tank"
@@ -89,7 +89,7 @@ Public Class ModuleTests
                    Assert.Equal("north", frm.txtDevName.Text) : Assert.Equal("plant", frm.txtGroupName.Text) : Assert.Equal("k1", frm.txtGroupKey.Text)
                    Assert.False(frm.chkAutoName.Checked) : Assert.Equal("log1", frm.txtTableName.Text)
                    Assert.Equal("host.invalid", frm.txtRemoteHostName.Text) : Assert.Equal("/db", frm.txtDatabasePath.Text) : Assert.Equal(8080D, frm.nudRemPort.Value)
-                   Assert.Equal(1, frm.cmbRecMode.SelectedIndex) : Assert.Equal(90, CInt(dtpRecInv.Value.TimeOfDay.TotalSeconds)) : Assert.True(frm.chkMonRec.Checked)
+                   Assert.Equal(1, frm.cmbRecMode.SelectedIndex) : Assert.Equal(12, CInt(dtpRecInv.Value.TimeOfDay.TotalSeconds)) : Assert.True(frm.chkMonRec.Checked)
                    Assert.True(frm.chkEnb3.Checked) : Assert.Equal(New TimeSpan(7, 30, 0), frm.dtpTm3.Value.TimeOfDay)
                    Assert.Equal(42D, frm.nudTgNum2.Value)
                    Assert.Equal("Tank", frm.txtNameAi1.Text)
