@@ -60,38 +60,18 @@ Public Class ModuleTests
                    Dim count As String = resp.Substring(8, resp.IndexOf(DlmRead) - 8)
                    Assert.Equal(DlmRead, frm.SendCommand("WS+BINFM=" & count, 1000, DlmRead, vbCr))
 
-                   Dim dtpRecInv As DateTimePicker = Ui.Field(Of DateTimePicker)(frm, "dtpRecInv")
-                   frm.txtLocalHostName.Text = "plant7"
-                   frm.radOffDhcp.Checked = True : frm.ipdIP.Text = "10.0.0.7" : frm.ipdNet.Text = "255.255.255.0" : frm.ipdDefg.Text = "10.0.0.254"
-                   frm.txtDevName.Text = "north" : frm.txtGroupName.Text = "plant" : frm.txtGroupKey.Text = "k1"
-                   frm.chkAutoName.Checked = False : frm.txtTableName.Text = "log1"
-                   frm.txtRemoteHostName.Text = "host.invalid" : frm.txtDatabasePath.Text = "/db" : frm.nudRemPort.Value = 8080
-                   frm.cmbRecMode.SelectedIndex = 1 : dtpRecInv.Value = dtpRecInv.MinDate.AddSeconds(12) : frm.chkMonRec.Checked = True
-                   frm.chkEnb3.Checked = True : frm.dtpTm3.Value = frm.dtpTm3.MinDate.AddHours(7).AddMinutes(30)
-                   frm.nudTgNum2.Value = 42
+                   WindowTests.FillWindow(frm)
                    frm.txtNameAi1.Text = "Tank"
                    Ui.Invoke(frm, "txtNameAis_LostFocus", frm.txtNameAi1, EventArgs.Empty)
-                   Assert.True(CBool(Ui.Invoke(frm, "SaveFrmControl")))
                    Assert.True(frm.dataCfg.WriteModuleConfig())
                    Assert.True(frm.dataCfg.Ais.All(Function(ai) ai.IsSameAi(False)))
                    Assert.True(frm.dataCfg.Ais.All(Function(ai) ai.IsSameAi(True)))
                    Assert.Equal(DlmRead, frm.SendCommand("WS+SVCFG", -1, DlmRead, vbCr))
                    Restart(frm)
 
-                   frm.txtLocalHostName.Text = "other" : frm.radOnDhcp.Checked = True : frm.txtDevName.Text = ""
-                   frm.nudRemPort.Value = 1 : frm.cmbRecMode.SelectedIndex = 0 : frm.chkEnb3.Checked = False : frm.nudTgNum2.Value = 0
-                   Assert.True(CBool(Ui.Invoke(frm, "SaveFrmControl")))
+                   WindowTests.ChangeWindow(frm)
                    Ui.Invoke(frm, "tsmiRead_Click", frm.tsmiRead, EventArgs.Empty)
-
-                   Assert.Equal("plant7", frm.txtLocalHostName.Text)
-                   Assert.True(frm.radOffDhcp.Checked) : Assert.Equal("10.0.0.7", frm.ipdIP.Text)
-                   Assert.Equal("255.255.255.0", frm.ipdNet.Text) : Assert.Equal("10.0.0.254", frm.ipdDefg.Text)
-                   Assert.Equal("north", frm.txtDevName.Text) : Assert.Equal("plant", frm.txtGroupName.Text) : Assert.Equal("k1", frm.txtGroupKey.Text)
-                   Assert.False(frm.chkAutoName.Checked) : Assert.Equal("log1", frm.txtTableName.Text)
-                   Assert.Equal("host.invalid", frm.txtRemoteHostName.Text) : Assert.Equal("/db", frm.txtDatabasePath.Text) : Assert.Equal(8080D, frm.nudRemPort.Value)
-                   Assert.Equal(1, frm.cmbRecMode.SelectedIndex) : Assert.Equal(12, CInt(dtpRecInv.Value.TimeOfDay.TotalSeconds)) : Assert.True(frm.chkMonRec.Checked)
-                   Assert.True(frm.chkEnb3.Checked) : Assert.Equal(New TimeSpan(7, 30, 0), frm.dtpTm3.Value.TimeOfDay)
-                   Assert.Equal(42D, frm.nudTgNum2.Value)
+                   WindowTests.AssertWindowFilled(frm, True)
                    Assert.Equal("Tank", frm.txtNameAi1.Text)
                End Sub)
     End Sub

@@ -14,6 +14,50 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
+    ''' Fills the window fields that the files and the module keep, away from the defaults, and
+    ''' saves them to dataCfg as Save, Export and Write do.
+    ''' </summary>
+    Friend Shared Sub FillWindow(ByVal frm As frmMain)
+        Dim dtpRecInv As DateTimePicker = Ui.Field(Of DateTimePicker)(frm, "dtpRecInv")
+        frm.txtLocalHostName.Text = "plant7"
+        frm.radOffDhcp.Checked = True : frm.ipdIP.Text = "10.0.0.7" : frm.ipdNet.Text = "255.255.255.0" : frm.ipdDefg.Text = "10.0.0.254"
+        Assert.True(frm.gpbOffDHCP.Enabled)
+        frm.radOnUserDNS.Checked = True : frm.ipdPriDNS.Text = "10.0.0.1"
+        frm.txtDevName.Text = "north" : frm.txtGroupName.Text = "plant" : frm.txtGroupKey.Text = "k1"
+        frm.chkAutoName.Checked = False : frm.txtTableName.Text = "log1"
+        frm.txtRemoteHostName.Text = "host.invalid" : frm.txtDatabasePath.Text = "/db" : frm.nudRemPort.Value = 8080
+        frm.cmbRecMode.SelectedIndex = 1 : dtpRecInv.Value = dtpRecInv.MinDate.AddSeconds(12) : frm.chkMonRec.Checked = True
+        frm.chkEnb3.Checked = True : frm.dtpTm3.Value = frm.dtpTm3.MinDate.AddHours(7).AddMinutes(30)
+        frm.nudTgNum2.Value = 42
+        Assert.True(CBool(Ui.Invoke(frm, "SaveFrmControl")))
+    End Sub
+
+    ''' <summary>
+    ''' Other values in the same fields, so that what comes back is seen to come from the file or
+    ''' the module.
+    ''' </summary>
+    Friend Shared Sub ChangeWindow(ByVal frm As frmMain)
+        frm.txtLocalHostName.Text = "other" : frm.radOnDhcp.Checked = True : frm.radOffUserDNS.Checked = True
+        frm.txtDevName.Text = "" : frm.chkAutoName.Checked = True : frm.txtTableName.Text = "x" : frm.nudRemPort.Value = 1
+        frm.cmbRecMode.SelectedIndex = 0 : frm.chkMonRec.Checked = False : frm.chkEnb3.Checked = False : frm.nudTgNum2.Value = 0
+        Assert.True(CBool(Ui.Invoke(frm, "SaveFrmControl")))
+    End Sub
+
+    Friend Shared Sub AssertWindowFilled(ByVal frm As frmMain, ByVal keepsHostName As Boolean)
+        Dim dtpRecInv As DateTimePicker = Ui.Field(Of DateTimePicker)(frm, "dtpRecInv")
+        If keepsHostName Then Assert.Equal("plant7", frm.txtLocalHostName.Text)
+        Assert.True(frm.radOffDhcp.Checked) : Assert.Equal("10.0.0.7", frm.ipdIP.Text)
+        Assert.Equal("255.255.255.0", frm.ipdNet.Text) : Assert.Equal("10.0.0.254", frm.ipdDefg.Text)
+        Assert.True(frm.radOnUserDNS.Checked) : Assert.Equal("10.0.0.1", frm.ipdPriDNS.Text)
+        Assert.Equal("north", frm.txtDevName.Text) : Assert.Equal("plant", frm.txtGroupName.Text) : Assert.Equal("k1", frm.txtGroupKey.Text)
+        Assert.False(frm.chkAutoName.Checked) : Assert.Equal("log1", frm.txtTableName.Text)
+        Assert.Equal("host.invalid", frm.txtRemoteHostName.Text) : Assert.Equal("/db", frm.txtDatabasePath.Text) : Assert.Equal(8080D, frm.nudRemPort.Value)
+        Assert.Equal(1, frm.cmbRecMode.SelectedIndex) : Assert.Equal(12, CInt(dtpRecInv.Value.TimeOfDay.TotalSeconds)) : Assert.True(frm.chkMonRec.Checked)
+        Assert.True(frm.chkEnb3.Checked) : Assert.Equal(New TimeSpan(7, 30, 0), frm.dtpTm3.Value.TimeOfDay)
+        Assert.Equal(42D, frm.nudTgNum2.Value)
+    End Sub
+
+    ''' <summary>
     ''' File > Save then Open, and File > Export then Import: what the window shows is saved, and
     ''' the file shows it again after the window was changed.
     ''' </summary>
@@ -23,37 +67,13 @@ Public Class WindowTests
     Public Sub SavedFileOpensWithTheWindowFields(ByVal kind As String)
         Ui.Run(Sub()
                    Dim frm As frmMain = Ui.Main
-                   Dim dtpRecInv As DateTimePicker = Ui.Field(Of DateTimePicker)(frm, "dtpRecInv")
-                   frm.txtLocalHostName.Text = "plant7"
-                   frm.radOffDhcp.Checked = True : frm.ipdIP.Text = "10.0.0.7" : frm.ipdNet.Text = "255.255.255.0"
-                   Assert.True(frm.gpbOffDHCP.Enabled)
-                   frm.radOnUserDNS.Checked = True : frm.ipdPriDNS.Text = "10.0.0.1"
-                   frm.txtDevName.Text = "north" : frm.txtGroupName.Text = "plant" : frm.txtGroupKey.Text = "k1"
-                   frm.chkAutoName.Checked = True
-                   frm.txtRemoteHostName.Text = "host.invalid" : frm.txtDatabasePath.Text = "/db" : frm.nudRemPort.Value = 8080
-                   frm.cmbRecMode.SelectedIndex = 1 : dtpRecInv.Value = dtpRecInv.MinDate.AddSeconds(90) : frm.chkMonRec.Checked = True
-                   frm.chkEnb3.Checked = True : frm.dtpTm3.Value = frm.dtpTm3.MinDate.AddHours(7).AddMinutes(30)
-                   frm.nudTgNum2.Value = 42
-                   Assert.True(CBool(Ui.Invoke(frm, "SaveFrmControl")))
+                   FillWindow(frm)
                    Dim path As String = IO.Path.GetTempFileName
                    If kind = "xml" Then Assert.True(frm.dataCfg.SaveFileCfg(path)) Else Assert.True(frm.dataCfg.SaveHexFile(path))
-
-                   frm.txtLocalHostName.Text = "other" : frm.radOnDhcp.Checked = True : frm.radOffUserDNS.Checked = True
-                   frm.txtDevName.Text = "" : frm.chkAutoName.Checked = False : frm.nudRemPort.Value = 1
-                   frm.cmbRecMode.SelectedIndex = 0 : frm.chkMonRec.Checked = False : frm.chkEnb3.Checked = False : frm.nudTgNum2.Value = 0
-                   Assert.True(CBool(Ui.Invoke(frm, "SaveFrmControl")))
-
+                   ChangeWindow(frm)
                    If kind = "xml" Then Assert.True(frm.dataCfg.OpenFileCfg(path)) Else Assert.True(frm.dataCfg.ReadHexFile(path))
                    Assert.True(frm.RefreshControl())
-                   If kind = "xml" Then Assert.Equal("plant7", frm.txtLocalHostName.Text)
-                   Assert.True(frm.radOffDhcp.Checked) : Assert.Equal("10.0.0.7", frm.ipdIP.Text) : Assert.Equal("255.255.255.0", frm.ipdNet.Text)
-                   Assert.True(frm.radOnUserDNS.Checked) : Assert.Equal("10.0.0.1", frm.ipdPriDNS.Text)
-                   Assert.Equal("north", frm.txtDevName.Text) : Assert.Equal("plant", frm.txtGroupName.Text) : Assert.Equal("k1", frm.txtGroupKey.Text)
-                   Assert.True(frm.chkAutoName.Checked)
-                   Assert.Equal("host.invalid", frm.txtRemoteHostName.Text) : Assert.Equal("/db", frm.txtDatabasePath.Text) : Assert.Equal(8080D, frm.nudRemPort.Value)
-                   Assert.Equal(1, frm.cmbRecMode.SelectedIndex) : Assert.Equal(90, CInt(dtpRecInv.Value.TimeOfDay.TotalSeconds)) : Assert.True(frm.chkMonRec.Checked)
-                   Assert.True(frm.chkEnb3.Checked) : Assert.Equal(New TimeSpan(7, 30, 0), frm.dtpTm3.Value.TimeOfDay)
-                   Assert.Equal(42D, frm.nudTgNum2.Value)
+                   AssertWindowFilled(frm, kind = "xml")
                End Sub)
     End Sub
 
