@@ -30,6 +30,8 @@ Public Class frmAiMonitor
     End Sub
 
     Private Sub frmAiMonitor_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Closing the Monitor window asks its MDI children first; they close with it.
+        If e.CloseReason = CloseReason.MdiFormClosing Then Exit Sub
         e.Cancel = True
         Me.Hide()
         RaiseEvent Ev_HideEvent()

@@ -68,6 +68,8 @@ Public Class frmDiMonitor
     End Property
 
     Private Sub frmDiMonitor_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Closing the Monitor window asks its MDI children first; they close with it.
+        If e.CloseReason = CloseReason.MdiFormClosing Then Exit Sub
         ' Cancelling keeps the form and its channel list alive for reuse.
         e.Cancel = True
         Me.Hide()

@@ -106,7 +106,8 @@ Public Class ModuleJobsTests
 
     ''' <summary>
     ''' Monitor: Read once fills both windows, Setup chooses the analog channels shown, Auto Read
-    ''' runs until Stop, and Arrange sizes the windows.
+    ''' runs until Stop, and Arrange sizes the windows. An inner window's close only hides it, and
+    ''' closing the Monitor window closes it with both windows still checked.
     ''' </summary>
     <Fact>
     Public Sub MonitorShowsLiveValuesOfTheChosenChannels()
@@ -142,6 +143,15 @@ Public Class ModuleJobsTests
 
                        Ui.Invoke(mon, "VerticalToolStripMenuItem_Click", mon.VerticalToolStripMenuItem, EventArgs.Empty)
                        Assert.Equal(mon.frmAiMonitor1.Width, mon.frmDiMonitor1.Left)
+
+                       mon.frmDiMonitor1.Close()
+                       Assert.False(mon.tsmiDi.Checked) : Assert.False(mon.frmDiMonitor1.Visible)
+                       mon.tsmiDi.PerformClick()
+                       Assert.True(mon.frmDiMonitor1.Visible)
+                       mon.Close()
+                       Assert.True(mon.IsDisposed)
+                       Assert.True(mon.tsmiAi.Checked AndAlso mon.tsmiDi.Checked)
+                       Assert.Equal({frm.dataCfg.Ais(1), frm.dataCfg.Ais(2), frm.dataCfg.Ais(3)}, frm.dataCfg.AiRefreshs.ToArray)
                    End Using
                End Sub)
     End Sub
