@@ -122,6 +122,7 @@ Public Class clsAi
         m_Order = Order
         ' Show numbers are 1-based: Order 0 gives BaseName "Ai0" and BaseNameShow "Ai1".
         m_OrderShow = Order + 1
+        strErrTitle = "Error!  Obj " & Me.ToString & OrderShowStr & " - " & frmMain.ProgramName
         m_BaseName = "Ai" & Order.ToString
         m_BaseNameShow = "Ai" & m_OrderShow.ToString
         m_DataConfigRef = DataConfigRef

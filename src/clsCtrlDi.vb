@@ -42,6 +42,7 @@ Public Class clsCtrlDi
             Visible = False
         Else
             m_txtHead.Text = "DI " & m_Di.OrderShowStr & " [" & m_Di.TypeStr & "]"
+            m_txtVal.Text = m_Di.ValueStr
 
             ' Only a Status channel colours the value box; the other modes reset it, since an earlier
             ' channel may have coloured it.

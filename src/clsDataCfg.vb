@@ -1159,8 +1159,7 @@ Public Class clsDataCfg
             Dim i As Integer = 0
             For Each Num As String In arrValue
                 Dim myNum As Integer
-                If IsNumeric(Num) Then
-                    myNum = Integer.Parse(Num)
+                If Integer.TryParse(Num, Globalization.NumberStyles.HexNumber, Me.f_Cul, myNum) Then
                     If myNum >= 0 And myNum <= 255 Then
                         m_MacAddress(i) = CByte(myNum)
                     End If
@@ -1894,7 +1893,7 @@ Public Class clsDataCfg
             If strArrResult.Length < 2 Then Return False
             ' "1.0" gives 1.0 and is accepted. "1.1" and "2.0" exceed 1 and are refused. "1" has
             ' only one part and is refused without a message.
-            Dim dblResult As Double = Double.Parse(strArrResult(0) & "." & strArrResult(1))
+            Dim dblResult As Double = Double.Parse(strArrResult(0) & "." & strArrResult(1), Me.f_Cul)
 
             If dblResult > 1 Then
                 MessageBox.Show("This program isn't support file version " & strValueIn & " .", "Warning - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -1905,7 +1904,7 @@ Public Class clsDataCfg
             strArrResult = strValueIn.Split(".")
             If strArrResult Is Nothing Then Return False
             If strArrResult.Length < 2 Then Return False
-            dblResult = Double.Parse(strArrResult(0) & "." & strArrResult(1))
+            dblResult = Double.Parse(strArrResult(0) & "." & strArrResult(1), Me.f_Cul)
 
             If dblResult > 1 Then
                 MessageBox.Show("This program isn't support firmware version " & strValueIn & " .", "Warning - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -2615,8 +2614,8 @@ Public Class clsDataCfg
             a = 0
 
             'Script 
-            For j = 1 To 4
-                Array.ConstrainedCopy(GetBytes(UploadDataScript, 32), 0, arrTmp, a, 32)
+            For Each strScript As String In {UploadDataScript, StepTestScript, SyncTimeScript, FutureAppScript}
+                Array.ConstrainedCopy(GetBytes(strScript, 32), 0, arrTmp, a, 32)
                 a = a + 32
                 i = i + 32
             Next
@@ -2996,12 +2995,14 @@ Public Class clsDataCfg
             Me.MaxTransferPerConnect = Func.ToUInt32(arrTmp, i)
             i = i + 4
 
-            ' Only the first 32-byte slot is decoded, into UploadDataScript. The other three
-            ' scripts keep their current values.
+            ' Four 32-byte slots: the upload, step-test, sync-time and future scripts.
             ifsIn.Read(arrTmp, 0, 128)
             i = 0
             Me.UploadDataScript = Func.ToStr(arrTmp, i, 32)
             i = i + 32
+            Me.StepTestScript = Func.ToStr(arrTmp, i, 32)
+            Me.SyncTimeScript = Func.ToStr(arrTmp, i + 32, 32)
+            Me.FutureAppScript = Func.ToStr(arrTmp, i + 64, 32)
 
             ifsIn.Read(arrTmp, 0, 128)
             i = 0

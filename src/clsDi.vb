@@ -289,7 +289,7 @@ Public Class clsDi
     End Property
 
     Public Sub New(ByVal Order As Byte, ByRef DataConfigRef As clsDataCfg)
-        strErrTitle = "Error!  Obj " & Me.ToString & m_Order.ToString + " - " & frmMain.ProgramName
+        strErrTitle = "Error!  Obj " & Me.ToString & Order.ToString + " - " & frmMain.ProgramName
         m_Order = Order
         ' Byte arithmetic, so an Order of 255 overflows and throws. With Order 3 the names become
         ' "Di3" and "Di4".

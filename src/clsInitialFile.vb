@@ -178,9 +178,9 @@ Public Class clsInitialFile
                 Return False
             End If
             strValue = ReadTag("ZALDEDOR", "HeaderFile", "FileVersion")
-            ' A missing tag gives Nothing and Parse throws. The outer Catch turns that into False
-            ' with no message.
-            Dim dblVersion As Double = Double.Parse(strValue)
+            ' A missing tag gives Nothing and Parse throws. The outer Catch reports it and returns
+            ' False.
+            Dim dblVersion As Double = Double.Parse(strValue, Globalization.CultureInfo.InvariantCulture)
             If dblVersion <> 1 Then
                 MessageBox.Show("This program isn't support File version " & dblVersion.ToString & ".", "Warning - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Return False
@@ -249,6 +249,7 @@ Public Class clsInitialFile
             frmMain.dataCfg.RfhItvMornitor = Single.Parse(strValue)
             Return True
         Catch ex As Exception
+            MessageBox.Show("Error! Func OpenFile : " & ex.Message, "Error - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End Try
     End Function

@@ -20,9 +20,9 @@ Public Class clsMsgTest
 
 
         ' The expected step is tested first, so "+CL28: END OF " counts as a normal step when it
-        ' is the 7th expected message. Collection is 1-based, so m_inxStep is valid only from 1 to
-        ' 7.
-        If StrPack.Contains(colTxtTest.Item(m_inxStep).ToString) Then
+        ' is the 7th expected message. Collection is 1-based; after the 7th step, m_inxStep is 8
+        ' and no step is expected.
+        If m_inxStep <= colTxtTest.Count AndAlso StrPack.Contains(colTxtTest.Item(m_inxStep).ToString) Then
             Console.WriteLine("Invoke!!! : " & StrPack)
             ' Invoke runs on the form's UI thread and waits for it to finish, so the step advances
             ' only after the display updates.

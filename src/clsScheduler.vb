@@ -90,7 +90,7 @@ Public Class clsScheduler
         ScdDay = (ScdDay And scdTime) >> 12
         ScdMonth = (ScdMonth And scdTime) >> 17
         ScdYear = (ScdYear And scdTime) >> 22
-        savyear = ((savyear And scdTime) >> 26) + 2000
+        savyear = (((savyear And scdTime) >> 26) And &H3F) + 2000
         ' Argument order is year, month, day, hour, minute, second, millisecond; milliseconds come
         ' back as 0.
         scdTimeDate = New Date(savyear, ScdYear, ScdMonth, ScdDay, ScdHour, ScdMin, 0)

@@ -64,6 +64,7 @@ Public Class clsXmlRead
         '=-----------
         XNode = m_xmlDoc.SelectSingleNode("//" & strTags(0))
         If Not XNode Is Nothing And TypeOf XNode Is XmlElement Then
+            If UBound(strTags) = 0 Then OutFile.WriteLine(XNode.InnerText)
             For Each strTemp In strTags
                 If intIndex > 0 Then
                     XNodeSub = XNode.SelectSingleNode(strTags(intIndex))

@@ -26,7 +26,7 @@ Public Class clsXmlWrite
     End Sub
 
     ''' <summary>
-    ''' Returns Nothing on failure, after which every write method throws.
+    ''' Reports a failure and returns Nothing, after which every write method throws.
     ''' </summary>
     Private Function CreateFileXML(ByVal filename As String) As XmlTextWriter
         Dim textWriter As XmlTextWriter = Nothing
@@ -41,6 +41,7 @@ Public Class clsXmlWrite
             '----
             Return textWriter
         Catch ex As Exception
+            MessageBox.Show("Error! Func CreateFileXML: " & ex.Message, "Error! Func CreateFileXML - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             If textWriter IsNot Nothing Then
                 textWriter.Close()
             End If

@@ -141,6 +141,7 @@ Public Class frmAiCalibrate
                 Me.Close()
             End If
         Catch ex As Exception
+            frmMain.ShowTssl("Save Setting Not Successful : " & ex.Message)
         Finally
             btnClose.Enabled = True
             ' The form closes on every path, including after an exception.

@@ -433,9 +433,11 @@ Partial Public Class frmMain
         RecStatus = SendCommand("WS" & CMDClear & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
         If Not RecStatus.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
             MessageBox.Show("Can't check data record.")
+            Return
         End If
         If Not RecStatus.StartsWith(StaClear) Then
             MessageBox.Show("Can't check data record.")
+            Return
         End If
 
         RecStatus = RecStatus.Remove(0, StaClear.Count)
@@ -480,9 +482,11 @@ Partial Public Class frmMain
         RecStatus = SendCommand("WS" & CMDRead & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
         If Not RecStatus.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
             MessageBox.Show("Can't check data record.")
+            Return
         End If
         If Not RecStatus.StartsWith(StaRead) Then
             MessageBox.Show("Can't check data record.")
+            Return
         End If
 
         ' The prefix and terminator are stripped from the count reply, so "+LOGFL:
@@ -518,7 +522,7 @@ Partial Public Class frmMain
                     strSend = "WS" & CMDRead & "=" & i & ",1"
                     SerialPort1.Write(strSend & vbCr)
                     If strSend.Length > 100 Then
-                        strTmp = strSend.Substring(1, 100)
+                        strTmp = strSend.Substring(0, 100)
                     Else
                         strTmp = strSend
                     End If
@@ -629,9 +633,11 @@ Partial Public Class frmMain
         RecStatus = SendCommand("WS" & CMDClear & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
         If Not RecStatus.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
             MessageBox.Show("Can't check data record.")
+            Return
         End If
         If Not RecStatus.StartsWith(StaClear) Then
             MessageBox.Show("Can't check data record.")
+            Return
         End If
 
         ' This follows the same sequence as clearing records: the "+LOGFL=?" count is sent back as
@@ -721,9 +727,10 @@ Partial Public Class frmMain
             Try
                 cli = New Client(txtRemoteHostName.Text, txtDatabasePath.Text, port.ToString, "CL28", txtGroupName.Text, txtGroupKey.Text, False, True, True)
                 mClientCnt = 1
-            Catch
+            Catch ex As Exception
                 ' If the constructor fails, the count stays at 0 and the form stays enabled.
                 mClientCnt = 0
+                MessageBox.Show("Error! Sub tsmRemote_Click : " & ex.Message, "Error! - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End Try
 

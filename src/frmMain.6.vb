@@ -388,6 +388,7 @@ Partial Public Class frmMain
                                             Replace("COM", ""))
             End If
         Next
+        regKey.Close()
 
     End Sub
     ''' <summary>

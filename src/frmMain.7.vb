@@ -92,7 +92,7 @@ Partial Public Class frmMain
         Dim idx As Integer
 #Region "Refresh from dataCfg to Control"
         'Check status button Test. if time upload < 5 minute disable button 
-        If (dtpUpInv.Value.Hour * 3600) + (dtpUpInv.Value.Minute * 60) + dtpUpInv.Value.Second < 300 Then
+        If dataCfg.ScdUpload.RepeatingTime < 300 Then
             btnTest.Enabled = False
         Else
             If firstTestCmd Then

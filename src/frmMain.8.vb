@@ -331,7 +331,7 @@ goExit:
                 txtRead.AppendText(vbNewLine & "(" & Format(Now, "HH:mm:ss:fffffff") & ")  >> " & strOut)
 
                 If strOut.Length > 100 Then
-                    strTemp = strOut.Substring(1, 100)
+                    strTemp = strOut.Substring(0, 100)
                 Else
                     strTemp = strOut
                 End If
@@ -447,7 +447,7 @@ goExit:
 
                 SerialPort1.Write(strOut & strEndChar)
                 If strOut.Length > 100 Then
-                    strTemp = strOut.Substring(1, 100)
+                    strTemp = strOut.Substring(0, 100)
                 Else
                     strTemp = strOut
                 End If
@@ -496,6 +496,9 @@ goExit:
                     Err.Raise(5000, , "TimeOut Error")
                     ToolStripStatusLabel3.Text &= "Receive(Time Out or Not Response) "
 
+                ElseIf intTmOut = 0 Then
+                    ' No reply was awaited, so there is none to check.
+                    strTemp = ""
                 Else
 
                     strReceive = strReceive.Substring(0, strReceive.Length - 1)

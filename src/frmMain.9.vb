@@ -216,9 +216,8 @@ OUT:
             dataCfg.LocationFrmAiMonitor = .frmAiMonitor1.Location
             dataCfg.LocationFrmDiMonitor = .frmDiMonitor1.Location
             dataCfg.ReadModeMornitor = .tspcmbAutoRd.Text
-            ' This runs after the dialog closes. A non-numeric interval throws here, after the
-            ' fields above are already stored.
-            dataCfg.RfhItvMornitor = Single.Parse(.tstxtRfhItv.Text)
+            ' This runs after the dialog closes. A non-numeric interval keeps the one stored.
+            If IsNumeric(.tstxtRfhItv.Text) Then dataCfg.RfhItvMornitor = Single.Parse(.tstxtRfhItv.Text)
         End With
     End Sub
 

@@ -15,21 +15,22 @@ Public Class frmMainMonitor
     End Property
 
 #Region "Communication Function"
-    Private Sub Read()
+    Private Function Read() As Boolean
         Try
             ' The combined read is used only when both windows are checked. If neither is checked,
-            ' nothing is sent.
+            ' nothing is sent and False is returned.
             If tsmiAi.Checked AndAlso tsmiDi.Checked Then
-                ReadMonitorAiDi()
+                Return ReadMonitorAiDi()
             ElseIf tsmiAi.Checked Then
-                ReadMonitorAi()
+                Return ReadMonitorAi()
             ElseIf tsmiDi.Checked Then
-                ReadMonitorDi()
+                Return ReadMonitorDi()
             End If
         Catch ex As Exception
             ToolStripStatusLabel3.Text = "Error! Read Monitor : " & ex.Message
         End Try
-    End Sub
+        Return False
+    End Function
     Public Function ReadMonitorAi() As Boolean
         Dim strResult As String = ""
         strResult = frmMain.CropSendCommand("R", data.AisValueStartAddress & "0010", 128)
@@ -100,8 +101,7 @@ Public Class frmMainMonitor
                     ShowTssl("Stop Auto Read succeeded")
                 End If
             Else
-                Read()
-                ShowTssl("Read module succeeded")
+                If Read() Then ShowTssl("Read module succeeded")
             End If
         Catch ex As Exception
             ToolStripStatusLabel3.Text = "Error! Sub tsbtnRead_Click : " & ex.ToString

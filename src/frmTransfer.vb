@@ -56,4 +56,11 @@ Public Class frmTransfer
     Private Sub frmTransfer_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.Timer1.Enabled = True
     End Sub
+
+    ''' <summary>
+    ''' The timer is not among the form's components, so the form's close releases it.
+    ''' </summary>
+    Private Sub frmTransfer_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Me.Timer1.Dispose()
+    End Sub
 End Class

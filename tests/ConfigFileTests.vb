@@ -34,7 +34,7 @@ Public Class ConfigFileTests
             For i As Integer = 0 To 5
                 .TagNumbers(i) = CByte(16 + i * 10)
             Next
-            .UploadDataScript = "up.php" : .RemoteHostName = "example.invalid" : .RemotePort = 8081 : .MaxTransferPerConnect = 500
+            .UploadDataScript = "up.php" : .StepTestScript = "step.php" : .SyncTimeScript = "time.php" : .FutureAppScript = "next.php" : .RemoteHostName = "example.invalid" : .RemotePort = 8081 : .MaxTransferPerConnect = 500
             For Each scd As clsScheduler In {.ScdAverageAi, .ScdUpload}
                 scd.StartTime = New Date(2026, 6, 1) : scd.StopTime = New Date(2026, 6, 2)
             Next
@@ -79,7 +79,8 @@ Public Class ConfigFileTests
         Assert.Equal(exp.GroupName, act.GroupName) : Assert.Equal(exp.GroupKey, act.GroupKey)
         Assert.Equal(exp.TableName, act.TableName) : Assert.Equal(exp.AutoTableName, act.AutoTableName)
         Assert.Equal(exp.TagNumbers, act.TagNumbers)
-        Assert.Equal(exp.UploadDataScript, act.UploadDataScript)
+        Assert.Equal(exp.UploadDataScript, act.UploadDataScript) : Assert.Equal(exp.StepTestScript, act.StepTestScript)
+        Assert.Equal(exp.SyncTimeScript, act.SyncTimeScript) : Assert.Equal(exp.FutureAppScript, act.FutureAppScript)
         Assert.Equal(exp.RemoteHostName, act.RemoteHostName) : Assert.Equal(exp.RemotePort, act.RemotePort)
         For Each pair In {({exp.ScdAverageAi, act.ScdAverageAi}), ({exp.ScdRecord, act.ScdRecord}), ({exp.ScdUpload, act.ScdUpload}), ({exp.ScdSyncTime, act.ScdSyncTime})}
             Assert.Equal(pair(0).SchedulerMode, pair(1).SchedulerMode) : Assert.Equal(pair(0).DayOfWork, pair(1).DayOfWork)
@@ -90,16 +91,21 @@ Public Class ConfigFileTests
         Assert.Equal(exp.CtrlAppointLst, act.CtrlAppointLst)
     End Sub
 
+    ''' <summary>
+    ''' Also on a machine whose culture writes a decimal comma.
+    ''' </summary>
     <Fact>
     Public Sub XmlFileGivesBackTheConfiguration()
         Ui.Run(Sub()
-                   Dim cfg As clsDataCfg = Sample()
-                   Dim path As String = IO.Path.GetTempFileName
-                   Assert.True(cfg.SaveFileCfg(path))
-                   Dim back As New clsDataCfg
-                   Assert.True(back.OpenFileCfg(path))
-                   AssertSameConfig(cfg, back)
-                   Assert.Equal(cfg.LocalHostName, back.LocalHostName)
+                   Ui.InCulture("de-DE", Sub()
+                                             Dim cfg As clsDataCfg = Sample()
+                                             Dim path As String = IO.Path.GetTempFileName
+                                             Assert.True(cfg.SaveFileCfg(path))
+                                             Dim back As New clsDataCfg
+                                             Assert.Empty(Ui.Answering(DialogResult.OK, Sub() Assert.True(back.OpenFileCfg(path))))
+                                             AssertSameConfig(cfg, back)
+                                             Assert.Equal(cfg.LocalHostName, back.LocalHostName)
+                                         End Sub)
                End Sub)
     End Sub
 

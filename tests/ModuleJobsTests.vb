@@ -48,6 +48,23 @@ Public Class ModuleJobsTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Clear Records, Read Log and Clear Log stop at their warning when the count query gets no
+    ''' answer, here with the port closed.
+    ''' </summary>
+    <Fact>
+    Public Sub RecordAndLogButtonsStopWhenTheCountQueryFails()
+        Ui.Run(Sub()
+                   Dim frm As frmMain = Ui.Main
+                   Ui.Invoke(frm, "ClosePort")
+                   For Each handler As String In {"btnClrRec_Click", "btnRdLog_Click", "btnClrLog_Click"}
+                       Dim texts As List(Of String) = Ui.Answering(DialogResult.Yes, Sub() Ui.Invoke(frm, handler, Nothing, EventArgs.Empty))
+                       Assert.Equal("Can't check data record.", texts.Last)
+                       Assert.Single(texts.Where(Function(t) t = texts.Last))
+                   Next
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub LogEntriesComeOneAtATimeAndClear()
         Ui.Run(Sub()
@@ -105,9 +122,9 @@ Public Class ModuleJobsTests
     End Sub
 
     ''' <summary>
-    ''' Monitor: Read once fills both windows, Setup chooses the analog channels shown, Auto Read
-    ''' runs until Stop, and Arrange sizes the windows. An inner window's close only hides it, and
-    ''' closing the Monitor window closes it with both windows still checked.
+    ''' Monitor: Read once fills both windows, Setup chooses the channels each shows, with their
+    ''' values, Auto Read runs until Stop, and Arrange sizes the windows. An inner window's close
+    ''' only hides it, and closing the Monitor window closes it with both windows still checked.
     ''' </summary>
     <Fact>
     Public Sub MonitorShowsLiveValuesOfTheChosenChannels()
@@ -124,14 +141,22 @@ Public Class ModuleJobsTests
                        Assert.Equal(frm.dataCfg.Ais(0).ValueStr, mon.frmAiMonitor1.txtVal1.Text)
                        Assert.NotEqual(" - ", mon.frmAiMonitor1.txtVal1.Text)
 
-                       Using setup As New frmCustomMonAi(mon.frmAiMonitor1)
-                           setup.Show()
-                           setup.lsvCur.Items(0).Selected = True
-                           Ui.Invoke(setup, "btnRemove_Click", setup.btnRemove, EventArgs.Empty)
-                           setup.Close()
-                       End Using
+                       For i As Integer = 0 To 1
+                           frm.dataCfg.Dis(i).Type(clsDi.enmTypeMode.Direct) = clsDi.enmDiType.Counter : frm.dataCfg.Dis(i).Value = i + 1
+                       Next
+                       frm.dataCfg.DiRefreshs.Clear() : frm.dataCfg.DiRefreshs.AddRange(frm.dataCfg.Dis)
+                       mon.frmDiMonitor1.UpdateCtrl() : mon.frmDiMonitor1.RefreshDisplay(True)
+                       For Each setup As Form In {CType(New frmCustomMonAi(mon.frmAiMonitor1), Form), New frmCustomMonDi(mon.frmDiMonitor1)}
+                           Using setup
+                               setup.Show()
+                               Ui.Field(Of ListView)(setup, "lsvCur").Items(0).Selected = True
+                               Ui.Invoke(setup, "btnRemove_Click", Nothing, EventArgs.Empty)
+                               setup.Close()
+                           End Using
+                       Next
                        Assert.Equal({frm.dataCfg.Ais(1), frm.dataCfg.Ais(2), frm.dataCfg.Ais(3)}, frm.dataCfg.AiRefreshs.ToArray)
                        Assert.Equal("AI 2", mon.frmAiMonitor1.txtHead1.Text)
+                       Assert.Equal(frm.dataCfg.Dis(1).ValueStr, mon.frmDiMonitor1.CtrlDis(0).txtVal.Text)
 
                        mon.tspcmbAutoRd.Text = "Auto Read"
                        Ui.Invoke(mon, "tsbtnRead_Click", mon.tsbtnRead, EventArgs.Empty)
@@ -153,6 +178,13 @@ Public Class ModuleJobsTests
                        Assert.True(mon.tsmiAi.Checked AndAlso mon.tsmiDi.Checked)
                        Assert.Equal({frm.dataCfg.Ais(1), frm.dataCfg.Ais(2), frm.dataCfg.Ais(3)}, frm.dataCfg.AiRefreshs.ToArray)
                    End Using
+                   ' Module > Monitor keeps the interval it had when the box is left with no number.
+                   frm.dataCfg.RfhItvMornitor = 2
+                   Ui.Answering(Sub(f)
+                                    CType(f, frmMainMonitor).tstxtRfhItv.Text = "two"
+                                    f.Close()
+                                End Sub, Sub() Ui.Invoke(frm, "tsmiMonitor_Click", frm.tsmiMonitor, EventArgs.Empty))
+                   Assert.Equal(2.0F, frm.dataCfg.RfhItvMornitor)
                End Sub)
     End Sub
 
@@ -254,12 +286,19 @@ Public Class ModuleJobsTests
     End Sub
 
     <Fact>
-    Public Sub QuietSyncTestEndsAndGivesTheWindowBack()
+    Public Sub SyncTestEndsOnSilenceOrOnItsLastStep()
         Ui.Run(Sub()
                    Dim frm As frmMain = Ui.Main
                    frm.btnTest.Enabled = False : frm.msp1.Enabled = False : frm.tmrFnhTest.Enabled = True
                    Ui.Invoke(frm, "tmrFnhTest_Tick", frm.tmrFnhTest, EventArgs.Empty)
                    Assert.True(frm.btnTest.Enabled) : Assert.True(frm.msp1.Enabled) : Assert.False(frm.tmrFnhTest.Enabled)
+                   ' A line after the last step, in the same read, is passed over.
+                   Dim msg As New clsMsgTest(frm) : frm.cmbSynData.SelectedIndex = 0
+                   For Each line As String In {"+ETH: INITIAL THE CONNECTION.", "+DHCP: MODULE'S IP IS 10.0.0.9", "+DNS: QUERY IP FROM HOST NAME h", "+TCP: CONNECTION IS ESTABLISHED.", "+HTTP: SEND DATA TO THE SERVER.", "+HTTP: COMPLETE TO h", "+CL28: END OF SYNCHRONIZE.", ""}
+                       msg.strInBuff = line & vbCrLf
+                       msg.Package(line, line.Length + 2)
+                   Next
+                   Assert.EndsWith("OK! Create database succeeded." & vbCrLf, frm.txtSTest.Text)
                End Sub)
     End Sub
 End Class

@@ -92,6 +92,47 @@ Friend Module Ui
     End Function
 
     ''' <summary>
+    ''' Runs work while a timer hands each modal window that opens to answer, which closes it as
+    ''' the user would; gives back the texts of the message boxes among them.
+    ''' </summary>
+    Public Function Answering(ByVal answer As Action(Of Form), ByVal work As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim met As New HashSet(Of Form)
+        Using tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                         If Not f.Modal OrElse Not f.Visible OrElse Not met.Add(f) Then Continue For
+                                         If f.GetType.Name = "MessageBoxForm" Then texts.Add(Field(Of String)(f, "msgbox_text"))
+                                         answer(f)
+                                     Next
+                                 End Sub
+            tmr.Start()
+            work()
+        End Using
+        Return texts
+    End Function
+
+    ''' <summary>
+    ''' The same, answering each window with this button.
+    ''' </summary>
+    Public Function Answering(ByVal result As DialogResult, ByVal work As Action) As List(Of String)
+        Return Answering(Sub(f) f.DialogResult = result, work)
+    End Function
+
+    ''' <summary>
+    ''' Runs work under the named culture, as on a machine set to it.
+    ''' </summary>
+    Public Sub InCulture(ByVal name As String, ByVal work As Action)
+        Dim before As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            work()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = before
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Keeps the message loop going until the condition holds or the time runs out.
     ''' </summary>
     Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal ms As Integer = 10000) As Boolean

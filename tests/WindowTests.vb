@@ -137,7 +137,8 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' File > Exit saves Initial.xml once the user said yes; the next start reads it back.
+    ''' File > Exit saves Initial.xml once the user said yes; the next start reads it back, also
+    ''' under a culture with a decimal comma.
     ''' </summary>
     <Fact>
     Public Sub ExitWritesTheInitialFileThatTheNextStartReads()
@@ -153,7 +154,7 @@ Public Class WindowTests
                        Assert.True(New clsInitialFile().SaveFile())
                        frm.tsptxtTmOut.Text = "1" : frm.dataCfg.AiRefreshs.Clear() : frm.dataCfg.MornitorDi = True
                        frm.dataCfg.ReadModeMornitor = "Read Once" : frm.dataCfg.RfhItvMornitor = 1
-                       Assert.True(New clsInitialFile().OpenFile())
+                       Assert.Empty(Ui.Answering(DialogResult.OK, Sub() Ui.InCulture("de-DE", Sub() Assert.True(New clsInitialFile().OpenFile()))))
                        Assert.Equal("1500", frm.tsptxtTmOut.Text) : Assert.Equal("release", frm.RunningMode)
                        Assert.Equal({frm.dataCfg.Ais(3)}, frm.dataCfg.AiRefreshs.ToArray)
                        Assert.False(frm.dataCfg.MornitorDi) : Assert.Equal(New Drawing.Size(700, 500), frm.dataCfg.SizeFrmMainMonitor)
@@ -176,6 +177,11 @@ Public Class WindowTests
                        Assert.Equal("Product Version : 1.07", about.lblProductver.Text)
                        Assert.Equal("0042", about.txtSerial.Text)
                        Assert.Equal({"02", "00", "AB", "00", "28", "01"}, about.txtMacs.Select(Function(t) t.Text).ToArray)
+                       about.btnWrMac.Enabled = True
+                       about.txtMacs(1).Text = "1G"
+                       Assert.Single(Ui.Answering(DialogResult.OK, Sub() Ui.Invoke(about, "btnWrMac_Click", about.btnWrMac, EventArgs.Empty)))
+                       Assert.True(about.btnWrMac.Enabled) : Assert.Equal(Cursors.Default, about.Cursor)
+                       Assert.Equal(New Byte() {2, 0, &HAB, 0, &H28, 1}, frm.dataCfg.MacAddressBytArr)
                    End Using
                End Sub)
     End Sub
