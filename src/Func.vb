@@ -4,7 +4,7 @@
 ''' as in the file bytes. Offsets and counts of the HexSub readers are in bytes.
 ''' </summary>
 Public Module Func
-    Public Enum enmCalenda
+    Public Enum enmCalendar
         Christian = 0
         ' Years run 543 ahead of the Christian calendar.
         Buddhist = 1
@@ -198,9 +198,9 @@ Public Module Func
         Return baseDate.Date + Date.ParseExact(value, "HH:mm:ss", culture).TimeOfDay
     End Function
 
-    Public Function CalendaPC() As enmCalenda
-        If TypeOf Globalization.CultureInfo.CurrentCulture.Calendar Is Globalization.ThaiBuddhistCalendar Then Return enmCalenda.Buddhist
-        Return enmCalenda.Christian
+    Public Function CalendarPC() As enmCalendar
+        If TypeOf Globalization.CultureInfo.CurrentCulture.Calendar Is Globalization.ThaiBuddhistCalendar Then Return enmCalendar.Buddhist
+        Return enmCalendar.Christian
     End Function
 #End Region
 End Module

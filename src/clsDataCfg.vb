@@ -12,7 +12,7 @@ Public Class clsDataCfg
     Public Shared ReadOnly s_MinDate As Date
 
 #Region "Obj public"
-    Private xtw1 As Xml.XmlTextWriter
+    Private xtw As Xml.XmlTextWriter
     Private xmlDoc As Xml.XmlDocument
 #End Region
 
@@ -123,10 +123,10 @@ Public Class clsDataCfg
     Private m_SizeFrmDiMonitor As Size
     Private m_LocationFrmAiMonitor As Drawing.Point
     Private m_LocationFrmDiMonitor As Drawing.Point
-    Private m_MornitorAi As Boolean
-    Private m_MornitorDi As Boolean
-    Private m_ReadModeMornitor As String
-    Private m_RfhItvMornitor As Single
+    Private m_MonitorAi As Boolean
+    Private m_MonitorDi As Boolean
+    Private m_ReadModeMonitor As String
+    Private m_RfhItvMonitor As Single
     'eth1.1
     Private m_LocalIPSta() As Byte
     Private m_DefaultGatewaySta() As Byte
@@ -139,7 +139,7 @@ Public Class clsDataCfg
 
 #Region "Property public - Module"
 
-    Public Property m_RTC As Date
+    Private m_RTC As Date
 
     Public ReadOnly Property AbortAccept() As Boolean
         Get
@@ -149,42 +149,42 @@ Public Class clsDataCfg
 
 
     'cfg Monitor - Property
-    Public Property RfhItvMornitor() As Single
+    Public Property RfhItvMonitor() As Single
         Get
-            Return m_RfhItvMornitor
+            Return m_RfhItvMonitor
         End Get
         Set(ByVal value As Single)
             ' Values below 1 are ignored without a message, and the previous interval stays.
             If value < 1 Then Exit Property
-            m_RfhItvMornitor = value
+            m_RfhItvMonitor = value
         End Set
     End Property
-    Public Property ReadModeMornitor() As String
+    Public Property ReadModeMonitor() As String
         Get
-            Return m_ReadModeMornitor
+            Return m_ReadModeMonitor
         End Get
         Set(ByVal value As String)
             ' Only these two exact strings are accepted; any other value is ignored.
             Select Case value
                 Case "Auto Read", "Read Once"
-                    m_ReadModeMornitor = value
+                    m_ReadModeMonitor = value
             End Select
         End Set
     End Property
-    Public Property MornitorAi() As Boolean
+    Public Property MonitorAi() As Boolean
         Get
-            Return m_MornitorAi
+            Return m_MonitorAi
         End Get
         Set(ByVal value As Boolean)
-            m_MornitorAi = value
+            m_MonitorAi = value
         End Set
     End Property
-    Public Property MornitorDi() As Boolean
+    Public Property MonitorDi() As Boolean
         Get
-            Return m_MornitorDi
+            Return m_MonitorDi
         End Get
         Set(ByVal value As Boolean)
-            m_MornitorDi = value
+            m_MonitorDi = value
         End Set
     End Property
     Public Property LocationFrmAiMonitor() As Drawing.Point
@@ -1521,9 +1521,9 @@ Public Class clsDataCfg
     ''' the text.
     ''' </summary>
     Private Sub AddXmlNode(ByVal strElement As String, ByVal strText As String)
-        Me.xtw1.WriteStartElement(strElement)
-        Me.xtw1.WriteString(strText)
-        Me.xtw1.WriteEndElement()
+        Me.xtw.WriteStartElement(strElement)
+        Me.xtw.WriteString(strText)
+        Me.xtw.WriteEndElement()
     End Sub
     ''' <summary>
     ''' Writes the configuration as indented UTF-8 XML under an ZALDEDOR element, with a HeaderFile
@@ -1533,22 +1533,22 @@ Public Class clsDataCfg
     Public Function SaveFileCfg(ByVal FileName As String) As Boolean
         Try
             ' The writer is opened in its own Try, so a bad path returns False before the Finally
-            ' below, which calls Close on xtw1.
-            Me.xtw1 = New Xml.XmlTextWriter(FileName, System.Text.Encoding.UTF8)
+            ' below, which calls Close on xtw.
+            Me.xtw = New Xml.XmlTextWriter(FileName, System.Text.Encoding.UTF8)
         Catch ex As Exception
             Return False
         End Try
 
         Try
 
-            Me.xtw1.Formatting = Xml.Formatting.Indented
-            Me.xtw1.Indentation = 4
+            Me.xtw.Formatting = Xml.Formatting.Indented
+            Me.xtw.Indentation = 4
             'start document
-            Me.xtw1.WriteStartDocument(True)
+            Me.xtw.WriteStartDocument(True)
 
-            Me.xtw1.WriteStartElement("ZALDEDOR")
+            Me.xtw.WriteStartElement("ZALDEDOR")
             ' header file
-            Me.xtw1.WriteStartElement("HeaderFile")
+            Me.xtw.WriteStartElement("HeaderFile")
             Me.AddXmlNode("ProgramName", frmMain.ProgramName)
             Me.AddXmlNode("ProgramVersion", frmMain.ProgramVersion)
             Me.AddXmlNode("Model", clsDataCfg.s_Model)
@@ -1559,11 +1559,11 @@ Public Class clsDataCfg
             ' OpenFileCfg requires exactly "FileConfig" in this element.
             Me.AddXmlNode("FileType", "FileConfig")         'them  FileConfig  - hoặc FileValue - kiểm tra tránh lưu nhầm file
             Me.AddXmlNode("FileVersion", "1.0")         ' của file (để tương lai sử dụng)
-            Me.xtw1.WriteEndElement()
+            Me.xtw.WriteEndElement()
 
             With Me
                 ' Network Config
-                Me.xtw1.WriteStartElement("LocalNetwork")
+                Me.xtw.WriteStartElement("LocalNetwork")
                 Me.AddXmlNode("LocalHostName", .LocalHostName)
                 Me.AddXmlNode("LocalIP", .LocalIP)
 
@@ -1574,20 +1574,20 @@ Public Class clsDataCfg
                 Me.AddXmlNode("SecondaryDNSServer", .SecondaryDNSServer)
                 Me.AddXmlNode("EnableDHCP", .EnableDHCP.ToString)
                 Me.AddXmlNode("EnableUserDNS", .EnableUserDNS.ToString)
-                Me.xtw1.WriteEndElement()
+                Me.xtw.WriteEndElement()
 
                 ' Config IO
-                Me.xtw1.WriteStartElement("IO_Config")
+                Me.xtw.WriteStartElement("IO_Config")
 
                 'save to file Di config
-                Me.xtw1.WriteStartElement("Dis")
+                Me.xtw.WriteStartElement("Dis")
                 For Each ctrlDi As clsDi In Me.Dis
                     With ctrlDi
-                        Me.xtw1.WriteStartElement("Di")
+                        Me.xtw.WriteStartElement("Di")
 
                         ' OpenFileCfg finds each channel by this attribute, so BaseNameShow values
                         ' must be unique within Dis and within Ais.
-                        Me.xtw1.WriteAttributeString(Nothing, "BaseName", Nothing, .BaseNameShow)
+                        Me.xtw.WriteAttributeString(Nothing, "BaseName", Nothing, .BaseNameShow)
                         Me.AddXmlNode("Type", CType(.Type(clsDi.enmTypeMode.Direct), clsDi.enmDiType).ToString)
                         Me.AddXmlNode("Enable", .Enable.ToString)
                         Me.AddXmlNode("Name", .Name)
@@ -1598,19 +1598,19 @@ Public Class clsDataCfg
                         Me.AddXmlNode("Offlabel", .OffLabel)
                         Me.AddXmlNode("Multiply", .Multiply.ToString)
 
-                        Me.xtw1.WriteEndElement()
+                        Me.xtw.WriteEndElement()
 
                     End With            'ctrlDi
                 Next
-                Me.xtw1.WriteEndElement()
+                Me.xtw.WriteEndElement()
 
                 'data ai
-                Me.xtw1.WriteStartElement("Ais")
+                Me.xtw.WriteStartElement("Ais")
                 For Each ctrlAi As clsAi In Me.Ais
                     With ctrlAi
-                        Me.xtw1.WriteStartElement("Ai")
+                        Me.xtw.WriteStartElement("Ai")
 
-                        Me.xtw1.WriteAttributeString(Nothing, "BaseName", Nothing, .BaseNameShow)
+                        Me.xtw.WriteAttributeString(Nothing, "BaseName", Nothing, .BaseNameShow)
                         Me.AddXmlNode("Type", CType(.Type(clsAi.enmTypeMode.Direct), clsAi.enmAiType).ToString)
                         Me.AddXmlNode("Enable", .Enable.ToString)
                         Me.AddXmlNode("Name", .Name)
@@ -1626,16 +1626,16 @@ Public Class clsDataCfg
                         Me.AddXmlNode("Zero", .Zero.ToString)
                         Me.AddXmlNode("Bias", .Bias.ToString)
                         Me.AddXmlNode("Rterminator", .Rterminator.ToString)
-                        Me.xtw1.WriteEndElement()
+                        Me.xtw.WriteEndElement()
 
                     End With            'ctrlAi
                 Next
-                Me.xtw1.WriteEndElement()
+                Me.xtw.WriteEndElement()
 
-                Me.xtw1.WriteEndElement()
+                Me.xtw.WriteEndElement()
 
                 'Database
-                Me.xtw1.WriteStartElement("DataBaseInformation") 'Database config
+                Me.xtw.WriteStartElement("DataBaseInformation") 'Database config
                 Me.AddXmlNode("DatabasePath", .DatabasePath)
                 Me.AddXmlNode("DeviceName", .DeviceName)
                 Me.AddXmlNode("GroupName", .GroupName)
@@ -1643,33 +1643,33 @@ Public Class clsDataCfg
                 Me.AddXmlNode("TableName", .TableName)
                 Me.AddXmlNode("AutoTableName", .AutoTableName.ToString)
 
-                Me.xtw1.WriteStartElement("TagNumbers") 'TagName
+                Me.xtw.WriteStartElement("TagNumbers") 'TagName
                 ' Entries are numbered from 1: TagNumber1 holds TagNumbers(0).
                 For i As Integer = 0 To Me.TagNumbers.Count - 1
                     Me.AddXmlNode("TagNumber" & (i + 1).ToString, .TagNumbers(i).ToString)
                 Next
-                Me.xtw1.WriteEndElement() 'end tagname
+                Me.xtw.WriteEndElement() 'end tagname
 
-                Me.xtw1.WriteEndElement() 'end database
+                Me.xtw.WriteEndElement() 'end database
 
                 'script
-                Me.xtw1.WriteStartElement("ScriptInformation")
+                Me.xtw.WriteStartElement("ScriptInformation")
                 Me.AddXmlNode("UploadData", .UploadDataScript)
                 Me.AddXmlNode("StepTest", .StepTestScript)
                 Me.AddXmlNode("SynchronizeTime", .SyncTimeScript)
                 Me.AddXmlNode("FutureApplication", .FutureAppScript)
-                Me.xtw1.WriteEndElement()
+                Me.xtw.WriteEndElement()
 
                 'Remote Host
-                Me.xtw1.WriteStartElement("RemoteHostInformation")
+                Me.xtw.WriteStartElement("RemoteHostInformation")
                 Me.AddXmlNode("RemoteHostName", .RemoteHostName)
                 Me.AddXmlNode("RemotePort", .RemotePort.ToString)
-                Me.xtw1.WriteEndElement()
+                Me.xtw.WriteEndElement()
 
                 'scheduler
-                Me.xtw1.WriteStartElement("Scheduler")
+                Me.xtw.WriteStartElement("Scheduler")
                 With .ScdAverageAi
-                    Me.xtw1.WriteStartElement("AverageAnalogInputApplication")
+                    Me.xtw.WriteStartElement("AverageAnalogInputApplication")
                     Me.AddXmlNode("SchedulerMode", CType(.SchedulerMode, clsScheduler.enmSchedulerMode).ToString)
                     Me.AddXmlNode("DayOfWork", .DayOfWork.ToString)
                     Me.AddXmlNode("RepeatingTime", .RepeatingTime.ToString)
@@ -1678,68 +1678,68 @@ Public Class clsDataCfg
                     Me.AddXmlNode("StartTime", .StartTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
                     Me.AddXmlNode("StopTime", .StopTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
 
-                    Me.xtw1.WriteEndElement()
+                    Me.xtw.WriteEndElement()
                 End With
                 With .ScdRecord
-                    Me.xtw1.WriteStartElement("RecordApplication")
+                    Me.xtw.WriteStartElement("RecordApplication")
                     Me.AddXmlNode("SchedulerMode", CType(.SchedulerMode, clsScheduler.enmSchedulerMode).ToString)
                     Me.AddXmlNode("DayOfWork", .DayOfWork.ToString)
                     Me.AddXmlNode("RepeatingTime", .RepeatingTime.ToString)
                     Me.AddXmlNode("StartTime", .StartTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
                     Me.AddXmlNode("StopTime", .StopTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
-                    Me.xtw1.WriteEndElement()
+                    Me.xtw.WriteEndElement()
                 End With
                 With .ScdUpload
-                    Me.xtw1.WriteStartElement("UploadDataApplication")
+                    Me.xtw.WriteStartElement("UploadDataApplication")
                     Me.AddXmlNode("SchedulerMode", CType(.SchedulerMode, clsScheduler.enmSchedulerMode).ToString)
                     Me.AddXmlNode("DayOfWork", .DayOfWork.ToString)
                     Me.AddXmlNode("RepeatingTime", .RepeatingTime.ToString)
                     Me.AddXmlNode("StartTime", .StartTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
                     Me.AddXmlNode("StopTime", .StopTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
-                    Me.xtw1.WriteEndElement()
+                    Me.xtw.WriteEndElement()
                 End With
                 With .ScdSyncTime
-                    Me.xtw1.WriteStartElement("SynchronizeTimeApplication")
+                    Me.xtw.WriteStartElement("SynchronizeTimeApplication")
                     Me.AddXmlNode("SchedulerMode", CType(.SchedulerMode, clsScheduler.enmSchedulerMode).ToString)
                     Me.AddXmlNode("DayOfWork", .DayOfWork.ToString)
                     Me.AddXmlNode("RepeatingTime", .RepeatingTime.ToString)
                     Me.AddXmlNode("StartTime", .StartTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
                     Me.AddXmlNode("StopTime", .StopTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
-                    Me.xtw1.WriteEndElement()
+                    Me.xtw.WriteEndElement()
                 End With
-                Me.xtw1.WriteStartElement("ValidTmNums")
+                Me.xtw.WriteStartElement("ValidTmNums")
                 For i As Integer = 0 To .ValidTmNums.Count - 1
                     ' Only the time of day is written. On load the date part comes back as
                     ' s_MinDate.
                     Me.AddXmlNode("ValidTmNum" & (i + 1).ToString, .ValidTmNums(i).ToString("HH:mm:ss", Me.f_Cul))
                 Next
-                Me.xtw1.WriteEndElement()
-                Me.xtw1.WriteStartElement("CtrlAppointLsts")
+                Me.xtw.WriteEndElement()
+                Me.xtw.WriteStartElement("CtrlAppointLsts")
                 ' One Boolean per ValidTmNums entry: bit i of CtrlAppointLst is stored under the
                 ' name with suffix i + 1.
                 For i As Integer = 0 To .ValidTmNums.Count - 1
                     Me.AddXmlNode("CtrlAppointLst" & (i + 1).ToString, .CtrlAppointLst(i).ToString)
                 Next
-                Me.xtw1.WriteEndElement()
+                Me.xtw.WriteEndElement()
 
-                Me.xtw1.WriteEndElement()
+                Me.xtw.WriteEndElement()
 
             End With
 
-            Me.xtw1.WriteEndElement() 'Root end Element 
+            Me.xtw.WriteEndElement() 'Root end Element 
 
             Return True
         Catch ex As Exception
             Return False
         Finally
             ' Runs on success and on failure, so the writer is always closed.
-            Me.xtw1.Close()
+            Me.xtw.Close()
         End Try
 
     End Function
 
     ''' <summary>
-    ''' Loads the file into xmlDoc for ReadTag and IsAvaliableTag. XmlResolver is cleared so that
+    ''' Loads the file into xmlDoc for ReadTag and IsAvailableTag. XmlResolver is cleared so that
     ''' external DTDs and entities are not fetched. A missing file or malformed XML shows a message
     ''' and returns False.
     ''' </summary>
@@ -1776,7 +1776,7 @@ Public Class clsDataCfg
         End Try
 
     End Function
-    Private Function IsAvaliableTag(ByVal strTag As String) As Boolean
+    Private Function IsAvailableTag(ByVal strTag As String) As Boolean
         ' True when an element with this name exists anywhere in xmlDoc.
         Dim xmlNode As System.Xml.XmlNode = Me.xmlDoc.SelectSingleNode("//" & strTag)
 
@@ -1860,7 +1860,7 @@ Public Class clsDataCfg
             End If
 
             ' The search uses "//", so ZALDEDOR is found at any depth, not only as the root.
-            If Not IsAvaliableTag("ZALDEDOR") Then
+            If Not IsAvailableTag("ZALDEDOR") Then
                 MessageBox.Show("This file isn't Zaldedor File.", "Warning - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 frmMain.ShowTssl("This file isn't Zaldedor File.")
                 Return False

@@ -26,8 +26,8 @@ Public Class clsDi
     Protected m_Type As enmDiType = enmDiType.NotUse  'Counter Or Status
     Protected m_OnLabel As String = ""              'On Text (status mode)
     Protected m_OffLabel As String = ""             'Off Text (status mode)
-    Protected ReadOnly s_OnColor As Color = Color.Red  'On Color (status mode)
-    Protected ReadOnly s_OffColor As Color = Color.Gray 'Off Color (status mode)
+    Protected ReadOnly m_OnColor As Color = Color.Red  'On Color (status mode)
+    Protected ReadOnly m_OffColor As Color = Color.Gray 'Off Color (status mode)
     Protected m_Enable As Boolean = False           'Flag Enable/Disable Di
     Protected m_Multiply As Single = 1              'Multiply
     Protected m_Value As Single                     'Value Of Di
@@ -247,7 +247,7 @@ Public Class clsDi
     ReadOnly Property ColorValue() As Color
         Get
             ' Any nonzero value counts as on.
-            If (m_Value = 0) Then Return s_OffColor Else Return s_OnColor
+            If (m_Value = 0) Then Return m_OffColor Else Return m_OnColor
         End Get
     End Property
     Property OffLabel() As String

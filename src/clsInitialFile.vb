@@ -2,13 +2,13 @@ Imports System
 Imports System.IO
 Imports System.Xml
 Public Class clsInitialFile
-    Private xtw1 As XmlTextWriter = Nothing
+    Private xtw As XmlTextWriter = Nothing
     Private xmlDoc As XmlDocument = Nothing
     Private InitialFileName As String = "Initial.xml"
     Private Sub AddXmlNode(ByVal strElement As String, ByVal strText As String)
-        xtw1.WriteStartElement(strElement)
-        xtw1.WriteString(strText)
-        xtw1.WriteEndElement()
+        xtw.WriteStartElement(strElement)
+        xtw.WriteString(strText)
+        xtw.WriteEndElement()
     End Sub
     Private Function LoadFileXML(ByVal filename As String) As Boolean
         Try
@@ -34,7 +34,7 @@ Public Class clsInitialFile
             Return False
         End Try
     End Function
-    Private Function IsAvaliableTag(ByVal strTag As String) As Boolean
+    Private Function IsAvailableTag(ByVal strTag As String) As Boolean
         ' "//" matches the element at any depth, not only as the root.
         Dim xnStatus As XmlNode = xmlDoc.SelectSingleNode("//" & strTag)
         If xnStatus Is Nothing = False And TypeOf xnStatus Is XmlElement Then
@@ -88,17 +88,17 @@ Public Class clsInitialFile
         Try
             ' This replaces any existing Initial.xml. Failing here, for example with no write
             ' access, reaches the outer Catch.
-            xtw1 = New XmlTextWriter(strPath, System.Text.Encoding.UTF8)
+            xtw = New XmlTextWriter(strPath, System.Text.Encoding.UTF8)
             Try
                 'Opens the document
-                xtw1.Formatting = Formatting.Indented
-                xtw1.Indentation = 4
-                xtw1.WriteStartDocument(True)
+                xtw.Formatting = Formatting.Indented
+                xtw.Indentation = 4
+                xtw.WriteStartDocument(True)
                 'write nodes
 
                 'head file
-                xtw1.WriteStartElement("ZALDEDOR")
-                xtw1.WriteStartElement("HeaderFile")
+                xtw.WriteStartElement("ZALDEDOR")
+                xtw.WriteStartElement("HeaderFile")
                 AddXmlNode("Program", frmMain.ProgramName)
                 AddXmlNode("Model", "CL28")
                 AddXmlNode("FileType", "InitialFile")
@@ -107,15 +107,15 @@ Public Class clsInitialFile
                 AddXmlNode("ModuleVersion", "1.0")
                 AddXmlNode("ProgramVersion", "1.0")
                 AddXmlNode("RunningMode", frmMain.RunningMode)
-                xtw1.WriteEndElement() 'closes file
+                xtw.WriteEndElement() 'closes file
 
                 'connection
-                xtw1.WriteStartElement("Connection")
+                xtw.WriteStartElement("Connection")
                 AddXmlNode("TmOut", frmMain.tsptxtTmOut.Text)
-                xtw1.WriteEndElement() 'closes file
+                xtw.WriteEndElement() 'closes file
 
-                'mornitor
-                xtw1.WriteStartElement("MornitorConfig")
+                'monitor
+                xtw.WriteStartElement("MornitorConfig")
                 Dim strAisRefresh As String = ""
                 ' Orders are joined with commas, for example orders 0, 2 and 5 give "0,2,5". An
                 ' empty list gives "".
@@ -130,25 +130,25 @@ Public Class clsInitialFile
                 Next
                 strDisRefresh = strDisRefresh.TrimEnd(",")
                 AddXmlNode("DisRefresh", strDisRefresh)
-                AddXmlNode("MornitorAi", IIf(frmMain.dataCfg.MornitorAi, "True", "False"))
-                AddXmlNode("MornitorDi", IIf(frmMain.dataCfg.MornitorDi, "True", "False"))
+                AddXmlNode("MornitorAi", IIf(frmMain.dataCfg.MonitorAi, "True", "False"))
+                AddXmlNode("MornitorDi", IIf(frmMain.dataCfg.MonitorDi, "True", "False"))
                 AddXmlNode("SizeFrmMainMonitor", frmMain.dataCfg.SizeFrmMainMonitor.Width.ToString & "," & frmMain.dataCfg.SizeFrmMainMonitor.Height.ToString)
                 AddXmlNode("SizeFrmAiMonitor", frmMain.dataCfg.SizeFrmAiMonitor.Width.ToString & "," & frmMain.dataCfg.SizeFrmAiMonitor.Height.ToString)
                 AddXmlNode("SizeFrmDiMonitor", frmMain.dataCfg.SizeFrmDiMonitor.Width.ToString & "," & frmMain.dataCfg.SizeFrmDiMonitor.Height.ToString)
                 AddXmlNode("LocationFrmAiMonitor", frmMain.dataCfg.LocationFrmAiMonitor.X.ToString & "," & frmMain.dataCfg.LocationFrmAiMonitor.Y.ToString)
                 AddXmlNode("LocationFrmDiMonitor", frmMain.dataCfg.LocationFrmDiMonitor.X.ToString & "," & frmMain.dataCfg.LocationFrmDiMonitor.Y.ToString)
-                AddXmlNode("ReadModeMornitor", frmMain.dataCfg.ReadModeMornitor)
-                AddXmlNode("RfhItvMornitor", frmMain.dataCfg.RfhItvMornitor.ToString)
-                xtw1.WriteEndElement() 'closes file
+                AddXmlNode("ReadModeMornitor", frmMain.dataCfg.ReadModeMonitor)
+                AddXmlNode("RfhItvMornitor", frmMain.dataCfg.RfhItvMonitor.ToString)
+                xtw.WriteEndElement() 'closes file
 
-                xtw1.WriteEndElement() 'closes file
+                xtw.WriteEndElement() 'closes file
                 Return True
             Catch ex As Exception
                 Return False
             Finally
                 ' This runs even when writing fails, so an error mid-way can leave a truncated
                 ' file while SaveFile returns False.
-                xtw1.Close() 'closes the document        
+                xtw.Close() 'closes the document        
             End Try
         Catch ex As Exception
             Return False
@@ -160,7 +160,7 @@ Public Class clsInitialFile
             If LoadFileXML(strPath) = False Then
                 Return False
             End If
-            If IsAvaliableTag("ZALDEDOR") = False Then
+            If IsAvailableTag("ZALDEDOR") = False Then
                 MessageBox.Show("This file isn't Zaldedor File.", "Warning - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 frmMain.ShowTssl("This file isn't Zaldedor File.")
                 Return False
@@ -213,8 +213,8 @@ Public Class clsInitialFile
                 End If
             Next
             strTags = {"ZALDEDOR", "MornitorConfig", "MornitorAi"}
-            frmMain.dataCfg.MornitorAi = Boolean.Parse(ReadTag(strTags))
-            frmMain.dataCfg.MornitorDi = Boolean.Parse(ReadTag(EditArr(strTags, 2, "MornitorDi")))
+            frmMain.dataCfg.MonitorAi = Boolean.Parse(ReadTag(strTags))
+            frmMain.dataCfg.MonitorDi = Boolean.Parse(ReadTag(EditArr(strTags, 2, "MornitorDi")))
             strValue = ReadTag(EditArr(strTags, 2, "SizeFrmMainMonitor"))
             ' "800,600" gives width 800 and height 600. Without a comma, arrSplit(1) throws.
             Dim arrSplit As String() = strValue.Split(",")
@@ -244,9 +244,9 @@ Public Class clsInitialFile
             iY = Integer.Parse(arrSplit(1))
             frmMain.dataCfg.LocationFrmDiMonitor = New Point(iX, iY)
             strValue = ReadTag(EditArr(strTags, 2, "ReadModeMornitor"))
-            frmMain.dataCfg.ReadModeMornitor = strValue
+            frmMain.dataCfg.ReadModeMonitor = strValue
             strValue = ReadTag(EditArr(strTags, 2, "RfhItvMornitor"))
-            frmMain.dataCfg.RfhItvMornitor = Single.Parse(strValue)
+            frmMain.dataCfg.RfhItvMonitor = Single.Parse(strValue)
             Return True
         Catch ex As Exception
             MessageBox.Show("Error! Func OpenFile : " & ex.Message, "Error - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -72,28 +72,27 @@ Public Class clsScheduler
     End Function
 
     ''' <summary>
-    ''' Reverses DateToIntScd. Each mask variable ends up holding the field one place below its
-    ''' name, e.g. ScdHour holds the minute and ScdYear the month.
+    ''' Reverses DateToIntScd.
     ''' </summary>
     Private Function IntScdToDate(ByVal scdTime As Int32) As DateTime
-        Dim ScdMin As Int32 = Convert.ToInt32(&H3F)
-        Dim ScdHour As Int32 = Convert.ToInt32(&HFC0)
-        Dim ScdDay As Int32 = Convert.ToInt32(&H1F000)
-        Dim ScdMonth As Int32 = Convert.ToInt32(&H3E0000)
-        Dim ScdYear As Int32 = Convert.ToInt32(&H3C00000)
-        Dim savyear As Int32 = Convert.ToInt32(&HFC000000)
+        Dim ScdSec As Int32 = Convert.ToInt32(&H3F)
+        Dim ScdMin As Int32 = Convert.ToInt32(&HFC0)
+        Dim ScdHour As Int32 = Convert.ToInt32(&H1F000)
+        Dim ScdDay As Int32 = Convert.ToInt32(&H3E0000)
+        Dim ScdMonth As Int32 = Convert.ToInt32(&H3C00000)
+        Dim ScdYear As Int32 = Convert.ToInt32(&HFC000000)
         Dim scdTimeDate As DateTime
         '---
-        ScdMin = ScdMin And scdTime
+        ScdSec = ScdSec And scdTime
         '--
-        ScdHour = (ScdHour And scdTime) >> 6
-        ScdDay = (ScdDay And scdTime) >> 12
-        ScdMonth = (ScdMonth And scdTime) >> 17
-        ScdYear = (ScdYear And scdTime) >> 22
-        savyear = (((savyear And scdTime) >> 26) And &H3F) + 2000
+        ScdMin = (ScdMin And scdTime) >> 6
+        ScdHour = (ScdHour And scdTime) >> 12
+        ScdDay = (ScdDay And scdTime) >> 17
+        ScdMonth = (ScdMonth And scdTime) >> 22
+        ScdYear = (((ScdYear And scdTime) >> 26) And &H3F) + 2000
         ' Argument order is year, month, day, hour, minute, second, millisecond; milliseconds come
         ' back as 0.
-        scdTimeDate = New Date(savyear, ScdYear, ScdMonth, ScdDay, ScdHour, ScdMin, 0)
+        scdTimeDate = New Date(ScdYear, ScdMonth, ScdDay, ScdHour, ScdMin, ScdSec, 0)
         '-----
         Return scdTimeDate
     End Function

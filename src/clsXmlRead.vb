@@ -13,7 +13,7 @@ Public Class clsXmlRead
 
     '---********---
     Sub New(ByVal PathFile As String)
-        ' xmlDoc stays Nothing when the file is missing or fails to load, and IsAvaliableTag and
+        ' xmlDoc stays Nothing when the file is missing or fails to load, and IsAvailableTag and
         ' ReadTag then throw.
         m_xmlDoc = LoadFileXML(PathFile)
     End Sub
@@ -43,7 +43,7 @@ Public Class clsXmlRead
     End Function
 
     '----
-    Public Function IsAvaliableTag(ByVal strTag As String) As Boolean
+    Public Function IsAvailableTag(ByVal strTag As String) As Boolean
         Dim XNode As XmlNode
         ' The "//" prefix matches the tag at any depth; only the first match counts.
         XNode = m_xmlDoc.SelectSingleNode("//" & strTag)

@@ -106,14 +106,14 @@ Public Class frmAbout
         Me.Cursor = Cursors.WaitCursor
         btnWrMac.Enabled = False
 
-        Dim BytLen() As Byte = New Byte(5) {}
+        Dim bytMac() As Byte = New Byte(5) {}
 
         Dim tmp As Integer
         Try
             For tmp = 0 To 5
                 ' Each box's hex text becomes one byte; text that isn't hex or a value outside 0
                 ' to 255 stops the write before anything is sent.
-                BytLen(tmp) = Byte.Parse(CStr(HexToInt(m_txtMacs(tmp).Text)))
+                bytMac(tmp) = Byte.Parse(CStr(HexToInt(m_txtMacs(tmp).Text)))
             Next
         Catch ex As Exception
             MessageBox.Show("Each MacAddress box takes one byte in hex (00 to FF).", "Write MaxAddress  - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -123,7 +123,7 @@ Public Class frmAbout
         End Try
         ' The config holds the new address before the device is written, so it keeps it even if
         ' the write fails.
-        frmMain.dataCfg.MacAddressBytArr = BytLen
+        frmMain.dataCfg.MacAddressBytArr = bytMac
 
         Dim response As String
         Dim StrHex As String = ""

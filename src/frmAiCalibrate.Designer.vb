@@ -23,7 +23,7 @@ Partial Class frmAiCalibrate
         Me.txtValue = New System.Windows.Forms.TextBox
         Me.lblValue = New System.Windows.Forms.Label
         Me.btnClose = New System.Windows.Forms.Button
-        Me.gpbAiCompsate = New System.Windows.Forms.GroupBox
+        Me.gpbAiCompensate = New System.Windows.Forms.GroupBox
         Me.Label56 = New System.Windows.Forms.Label
         Me.nudBias = New System.Windows.Forms.NumericUpDown
         Me.Label55 = New System.Windows.Forms.Label
@@ -31,7 +31,7 @@ Partial Class frmAiCalibrate
         Me.nudSpan = New System.Windows.Forms.NumericUpDown
         Me.Label54 = New System.Windows.Forms.Label
         Me.tmrClr = New System.Windows.Forms.Timer(Me.components)
-        Me.ToolStripStatusLabel2 = New System.Windows.Forms.StatusStrip
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel
         Me.lblType = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
@@ -39,11 +39,11 @@ Partial Class frmAiCalibrate
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.nudInc = New System.Windows.Forms.NumericUpDown
-        Me.gpbAiCompsate.SuspendLayout()
+        Me.gpbAiCompensate.SuspendLayout()
         CType(Me.nudBias, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudZero, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudSpan, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.ToolStripStatusLabel2.SuspendLayout()
+        Me.StatusStrip1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         CType(Me.nudInc, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -76,17 +76,17 @@ Partial Class frmAiCalibrate
         Me.btnClose.Text = "Close"
         Me.btnClose.UseVisualStyleBackColor = True
         '
-        'gpbAiCompsate
+        'gpbAiCompensate
         '
-        Me.gpbAiCompsate.Controls.Add(Me.Label56)
-        Me.gpbAiCompsate.Controls.Add(Me.nudBias)
-        Me.gpbAiCompsate.ForeColor = System.Drawing.Color.DarkGreen
-        Me.gpbAiCompsate.Location = New System.Drawing.Point(13, 73)
-        Me.gpbAiCompsate.Name = "gpbAiCompsate"
-        Me.gpbAiCompsate.Size = New System.Drawing.Size(170, 59)
-        Me.gpbAiCompsate.TabIndex = 238
-        Me.gpbAiCompsate.TabStop = False
-        Me.gpbAiCompsate.Text = "Compensate Bias"
+        Me.gpbAiCompensate.Controls.Add(Me.Label56)
+        Me.gpbAiCompensate.Controls.Add(Me.nudBias)
+        Me.gpbAiCompensate.ForeColor = System.Drawing.Color.DarkGreen
+        Me.gpbAiCompensate.Location = New System.Drawing.Point(13, 73)
+        Me.gpbAiCompensate.Name = "gpbAiCompensate"
+        Me.gpbAiCompensate.Size = New System.Drawing.Size(170, 59)
+        Me.gpbAiCompensate.TabIndex = 238
+        Me.gpbAiCompensate.TabStop = False
+        Me.gpbAiCompensate.Text = "Compensate Bias"
         '
         'Label56
         '
@@ -149,15 +149,15 @@ Partial Class frmAiCalibrate
         '
         Me.tmrClr.Interval = 2000
         '
-        'ToolStripStatusLabel2
+        'StatusStrip1
         '
-        Me.ToolStripStatusLabel2.AutoSize = False
-        Me.ToolStripStatusLabel2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3})
-        Me.ToolStripStatusLabel2.Location = New System.Drawing.Point(0, 244)
-        Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
-        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(345, 22)
-        Me.ToolStripStatusLabel2.TabIndex = 246
-        Me.ToolStripStatusLabel2.Text = "StatusStrip1"
+        Me.StatusStrip1.AutoSize = False
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 244)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(345, 22)
+        Me.StatusStrip1.TabIndex = 246
+        Me.StatusStrip1.Text = "StatusStrip1"
         '
         'ToolStripStatusLabel3
         '
@@ -237,22 +237,22 @@ Partial Class frmAiCalibrate
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblType)
-        Me.Controls.Add(Me.ToolStripStatusLabel2)
+        Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.txtValue)
         Me.Controls.Add(Me.lblValue)
         Me.Controls.Add(Me.btnClose)
-        Me.Controls.Add(Me.gpbAiCompsate)
+        Me.Controls.Add(Me.gpbAiCompensate)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Name = "frmAiCalibrate"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "frmAiCalibrate"
-        Me.gpbAiCompsate.ResumeLayout(False)
-        Me.gpbAiCompsate.PerformLayout()
+        Me.gpbAiCompensate.ResumeLayout(False)
+        Me.gpbAiCompensate.PerformLayout()
         CType(Me.nudBias, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudZero, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.nudSpan, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ToolStripStatusLabel2.ResumeLayout(False)
-        Me.ToolStripStatusLabel2.PerformLayout()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.nudInc, System.ComponentModel.ISupportInitialize).EndInit()
@@ -263,7 +263,7 @@ Partial Class frmAiCalibrate
     Friend WithEvents txtValue As System.Windows.Forms.TextBox
     Friend WithEvents lblValue As System.Windows.Forms.Label
     Friend WithEvents btnClose As System.Windows.Forms.Button
-    Friend WithEvents gpbAiCompsate As System.Windows.Forms.GroupBox
+    Friend WithEvents gpbAiCompensate As System.Windows.Forms.GroupBox
     Friend WithEvents Label56 As System.Windows.Forms.Label
     Friend WithEvents nudBias As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label55 As System.Windows.Forms.Label
@@ -271,7 +271,7 @@ Partial Class frmAiCalibrate
     Friend WithEvents nudSpan As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label54 As System.Windows.Forms.Label
     Friend WithEvents tmrClr As System.Windows.Forms.Timer
-    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblType As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -37,12 +37,12 @@ Public Class frmAiMonitor
         RaiseEvent Ev_HideEvent()
     End Sub
 
-    Public Sub RefreshDisplay(ByVal RdMonSucess As Boolean)
+    Public Sub RefreshDisplay(ByVal RdMonSuccess As Boolean)
         For Each ctrl As clsCtrlAi In m_CtrlAis
             If Not ctrl.Visible Then
                 Exit For
             End If
-            If RdMonSucess Then
+            If RdMonSuccess Then
                 ctrl.RefreshDisplay()
             Else
                 ctrl.txtVal.Text = " - "

@@ -76,7 +76,7 @@ Public Class frmDiMonitor
         RaiseEvent Ev_HideEvent()
     End Sub
 
-    Public Sub RefreshDisplay(ByVal RdMonSucess As Boolean)
+    Public Sub RefreshDisplay(ByVal RdMonSuccess As Boolean)
         'Update display value from refersh Monitoring
         For Each ctrl As clsCtrlDi In m_CtrlDis
             ' Stops at the first hidden channel, so any later channel keeps its old text even if
@@ -84,7 +84,7 @@ Public Class frmDiMonitor
             If Not ctrl.Visible Then
                 Exit For
             End If
-            If RdMonSucess Then
+            If RdMonSuccess Then
                 ctrl.RefreshDisplay()
             Else
                 ctrl.txtVal.Text = " - "

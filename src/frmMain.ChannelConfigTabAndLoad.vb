@@ -52,7 +52,7 @@ Partial Public Class frmMain
 
     'Tab Digital Input
 
-    Private Sub nuDiPoint_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudDiPoint.ValueChanged
+    Private Sub nudDiPoint_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudDiPoint.ValueChanged
         ' Same "Edit" guard as the analog Point.
         If nudDiPoint.Tag = "Edit" Then Return
 
@@ -378,13 +378,13 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub RefreshCOMPort()
         Dim regKey As Microsoft.Win32.RegistryKey
-        Dim subKey As String
+        Dim valueName As String
         tscmbPort.Items.Clear()
         regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("HARDWARE\\DEVICEMAP\\SERIALCOMM")
         If regKey Is Nothing Then Exit Sub
-        For Each subKey In regKey.GetValueNames
-            If subKey.Contains("\Device") Then
-                tscmbPort.Items.Add(regKey.GetValue(subKey).ToString(). _
+        For Each valueName In regKey.GetValueNames
+            If valueName.Contains("\Device") Then
+                tscmbPort.Items.Add(regKey.GetValue(valueName).ToString(). _
                                             Replace("COM", ""))
             End If
         Next

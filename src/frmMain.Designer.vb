@@ -16,7 +16,7 @@ Partial Class frmMain
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.ToolStripStatusLabel2 = New System.Windows.Forms.StatusStrip()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.tspb1 = New System.Windows.Forms.ToolStripProgressBar()
         Me.pnlBase = New System.Windows.Forms.Panel()
@@ -509,7 +509,7 @@ Partial Class frmMain
         Me.ofdl1 = New System.Windows.Forms.OpenFileDialog()
         Me.svHex = New System.Windows.Forms.SaveFileDialog()
         Me.opnHex = New System.Windows.Forms.OpenFileDialog()
-        Me.ToolStripStatusLabel2.SuspendLayout()
+        Me.StatusStrip1.SuspendLayout()
         Me.pnlBase.SuspendLayout()
         Me.tbcMain.SuspendLayout()
         Me.tbpNetworkStatus.SuspendLayout()
@@ -602,15 +602,15 @@ Partial Class frmMain
         Me.tspTool.SuspendLayout()
         Me.SuspendLayout()
         '
-        'ToolStripStatusLabel2
+        'StatusStrip1
         '
-        Me.ToolStripStatusLabel2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3, Me.tspb1})
-        Me.ToolStripStatusLabel2.Location = New System.Drawing.Point(0, 431)
-        Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
-        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(720, 22)
-        Me.ToolStripStatusLabel2.SizingGrip = False
-        Me.ToolStripStatusLabel2.TabIndex = 73
-        Me.ToolStripStatusLabel2.Text = "StatusStrip1"
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3, Me.tspb1})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 431)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(720, 22)
+        Me.StatusStrip1.SizingGrip = False
+        Me.StatusStrip1.TabIndex = 73
+        Me.StatusStrip1.Text = "StatusStrip1"
         '
         'ToolStripStatusLabel3
         '

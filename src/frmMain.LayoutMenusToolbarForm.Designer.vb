@@ -737,7 +737,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.tspTool)
         Me.Controls.Add(Me.msp1)
         Me.Controls.Add(Me.pnlBase)
-        Me.Controls.Add(Me.ToolStripStatusLabel2)
+        Me.Controls.Add(Me.StatusStrip1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -745,8 +745,8 @@ Partial Class frmMain
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "frmMain"
-        Me.ToolStripStatusLabel2.ResumeLayout(False)
-        Me.ToolStripStatusLabel2.PerformLayout()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
         Me.pnlBase.ResumeLayout(False)
         Me.tbcMain.ResumeLayout(False)
         Me.tbpNetworkStatus.ResumeLayout(False)

@@ -118,7 +118,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
-        ToolStripStatusLabel2.Size = New Size(Me.Size.Width - 8, 22)
+        StatusStrip1.Size = New Size(Me.Size.Width - 8, 22)
         ToolStripStatusLabel3.Size = New Size(Me.Size.Width - 166, 17)
     End Sub
 

@@ -45,7 +45,7 @@ Partial Public Class frmMain
     'Hàm Sering lệnh CropSend
     Function CropSendCommand(ByVal strMode As String, ByVal strInput As String, ByVal intCrop As Integer) As String
         Dim i As Integer
-        Dim intSldInx, intRem, intQuone, intNumDate As Integer
+        Dim intSldInx, intRem, intNumSend, intNumData As Integer
         Dim Send As String
         Dim RecStr As String
         Dim DataDefine As String = ""
@@ -59,26 +59,26 @@ Partial Public Class frmMain
         ' The first four hex digits are the start index and the next four the item count, so
         ' "0010000A" means ten items from index 0x10.
         intSldInx = Convert.ToInt32(strInput.Substring(0, 4), 16)
-        intNumDate = Convert.ToInt32(strInput.Substring(4, 4), 16)
+        intNumData = Convert.ToInt32(strInput.Substring(4, 4), 16)
         If strMode = "W" Then
             i = strInput.Length - 8
             ' Write data must be two hex characters per item: a count of 0x0A needs 20 characters
             ' after the header.
-            If i <> intNumDate * 2 Then
+            If i <> intNumData * 2 Then
                 MessageBox.Show("Error! CropSendCommand : Size DataReal isn't math Size DataDefine.")
                 Return ""
             End If
         End If
         ' A chunk is never larger than the whole request. With a count of zero this makes intCrop
         ' zero, and the Mod below then throws DivideByZeroException.
-        If intCrop > intNumDate Then intCrop = intNumDate
+        If intCrop > intNumData Then intCrop = intNumData
         ' Tính số lần gửi
-        intRem = intNumDate Mod intCrop
-        intQuone = CInt(Fix(intNumDate / intCrop))
-        If intRem <> 0 Then intQuone += 1
+        intRem = intNumData Mod intCrop
+        intNumSend = CInt(Fix(intNumData / intCrop))
+        If intRem <> 0 Then intNumSend += 1
         If strMode = "R" Then
-            For i = 1 To intQuone
-                If i = intQuone And intRem <> 0 Then
+            For i = 1 To intNumSend
+                If i = intNumSend And intRem <> 0 Then
                     ' Hex pads to four digits only while the value is below 0x10000; a larger
                     ' index gives a longer field.
                     Send = SendCommand(strMode, Hex(intSldInx + intCrop * (i - 1)).ToString.PadLeft(4, "0"c) & Hex(intRem).ToString.PadLeft(4, "0"c), -1, -1)
@@ -91,8 +91,8 @@ Partial Public Class frmMain
                 RecStr &= Send
             Next
         ElseIf strMode = "W" Then
-            For i = 1 To intQuone
-                If i = intQuone And intRem <> 0 Then
+            For i = 1 To intNumSend
+                If i = intNumSend And intRem <> 0 Then
                     Send = Hex(intSldInx + intCrop * (i - 1)).ToString.PadLeft(4, "0"c) & _
                     Hex(intRem).ToString.PadLeft(4, "0"c) & _
                     DataDefine.Substring((i - 1) * intCrop * 2, intRem * 2)
@@ -197,27 +197,27 @@ OUT:
 
     Private Sub tsmiMonitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiMonitor.Click
         With New frmMainMonitor
-            .tsmiAi.Checked = dataCfg.MornitorAi
-            .tsmiDi.Checked = dataCfg.MornitorDi
+            .tsmiAi.Checked = dataCfg.MonitorAi
+            .tsmiDi.Checked = dataCfg.MonitorDi
             .Size = dataCfg.SizeFrmMainMonitor
             .frmAiMonitor1.Size = dataCfg.SizeFrmAiMonitor
             .frmDiMonitor1.Size = dataCfg.SizeFrmDiMonitor
             .frmAiMonitor1.Location = dataCfg.LocationFrmAiMonitor
             .frmDiMonitor1.Location = dataCfg.LocationFrmDiMonitor
-            .tspcmbAutoRd.Text = dataCfg.ReadModeMornitor
-            .tstxtRfhItv.Text = dataCfg.RfhItvMornitor.ToString
+            .tspcmbAutoRd.Text = dataCfg.ReadModeMonitor
+            .tstxtRfhItv.Text = dataCfg.RfhItvMonitor.ToString
             .ShowDialog()
 
-            dataCfg.MornitorAi = .tsmiAi.Checked
-            dataCfg.MornitorDi = .tsmiDi.Checked
+            dataCfg.MonitorAi = .tsmiAi.Checked
+            dataCfg.MonitorDi = .tsmiDi.Checked
             dataCfg.SizeFrmMainMonitor = .Size
             dataCfg.SizeFrmAiMonitor = .frmAiMonitor1.Size
             dataCfg.SizeFrmDiMonitor = .frmDiMonitor1.Size
             dataCfg.LocationFrmAiMonitor = .frmAiMonitor1.Location
             dataCfg.LocationFrmDiMonitor = .frmDiMonitor1.Location
-            dataCfg.ReadModeMornitor = .tspcmbAutoRd.Text
+            dataCfg.ReadModeMonitor = .tspcmbAutoRd.Text
             ' This runs after the dialog closes. A non-numeric interval keeps the one stored.
-            If IsNumeric(.tstxtRfhItv.Text) Then dataCfg.RfhItvMornitor = Single.Parse(.tstxtRfhItv.Text)
+            If IsNumeric(.tstxtRfhItv.Text) Then dataCfg.RfhItvMonitor = Single.Parse(.tstxtRfhItv.Text)
         End With
     End Sub
 
@@ -230,9 +230,9 @@ OUT:
             MessageBox.Show("Cann't Read RealTimeClock. Please Try Again.", "Error! - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         ElseIf dataCfg.RTC.Year < 2000 Then
             ' The other calendar shows years 543 higher: 2000 becomes 2543 and 2063 becomes 2606.
-            MessageBox.Show("Program can't Support  Year Less than " & IIf(Func.CalendaPC = Func.enmCalenda.Christian, "2000", "2543") & ". Please Set Date & Time Again.", "Warning! - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Program can't Support  Year Less than " & IIf(Func.CalendarPC = Func.enmCalendar.Christian, "2000", "2543") & ". Please Set Date & Time Again.", "Warning! - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         ElseIf dataCfg.RTC.Year > 2063 Then
-            MessageBox.Show("Program can't Support  Year More than " & IIf(Func.CalendaPC = Func.enmCalenda.Christian, "2063", "2606") & ". Please Set Date & Time Again.", "Warning! - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Program can't Support  Year More than " & IIf(Func.CalendarPC = Func.enmCalendar.Christian, "2063", "2606") & ". Please Set Date & Time Again.", "Warning! - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
         ' The clock dialog opens even when the read failed or the year is out of range.
         With New frmRTC

@@ -20,35 +20,35 @@ Partial Public Class frmMain
     Private Sub btnWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiWrite.Click, tsbWrite.Click
         If MessageBox.Show("Do you want to write data?", "Write Module - " & ProgramName, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then Exit Sub
         Dim bytCount As Byte
-        Dim strAiCmd As String = ""
-        Dim strAiOutPut As String = ""
+        Dim strCmd As String = ""
+        Dim strReplyHead As String = ""
         Dim strAiDifference As String = ""
 
         Dim strRtn As String = ""
 
         Dim strResp As String = ""
 
-        strAiCmd = "+BINFL"
-        strAiOutPut = strAiCmd & ": "
-        strResp = SendCommand("WS" & strAiCmd & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
+        strCmd = "+BINFL"
+        strReplyHead = strCmd & ": "
+        strResp = SendCommand("WS" & strCmd & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
         If Not strResp.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
             MessageBox.Show("Can't check data record.")
             Exit Sub
         End If
-        If Not strResp.StartsWith(strAiOutPut) Then
+        If Not strResp.StartsWith(strReplyHead) Then
             MessageBox.Show("Can't check data record.")
             Exit Sub
         End If
-        strResp = strResp.Remove(0, strAiOutPut.Count)
+        strResp = strResp.Remove(0, strReplyHead.Count)
         strResp = strResp.Remove(strResp.IndexOf(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf))
         If strResp <> "0" Then
             Dim msg As MsgBoxResult = MsgBox("There are some record data. Do you want to clear these data before writing config? If you want to save these data, please click cancel.", MsgBoxStyle.YesNoCancel)
             If msg = MsgBoxResult.Cancel Then
                 Exit Sub
             ElseIf msg = MsgBoxResult.Yes Then
-                strAiCmd = "+BINFM"
-                strAiOutPut = strAiCmd & ":" & vbCrLf
-                strResp = SendCommand("WS" & strAiCmd & "=" & strResp, 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
+                strCmd = "+BINFM"
+                strReplyHead = strCmd & ":" & vbCrLf
+                strResp = SendCommand("WS" & strCmd & "=" & strResp, 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
                 If Not strResp.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
                     MessageBox.Show("Can't clear data record.")
                     Exit Sub

@@ -41,13 +41,13 @@ Partial Class frmMainMonitor
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.tsbtnRead = New System.Windows.Forms.ToolStripButton
         Me.tmrAutoRead = New System.Windows.Forms.Timer(Me.components)
-        Me.ToolStripStatusLabel2 = New System.Windows.Forms.StatusStrip
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel
         Me.tspb1 = New System.Windows.Forms.ToolStripProgressBar
         Me.tmrClr = New System.Windows.Forms.Timer(Me.components)
         Me.msp1.SuspendLayout()
         Me.tsp1.SuspendLayout()
-        Me.ToolStripStatusLabel2.SuspendLayout()
+        Me.StatusStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'msp1
@@ -180,14 +180,14 @@ Partial Class frmMainMonitor
         '
         Me.tmrAutoRead.Interval = 1000
         '
-        'ToolStripStatusLabel2
+        'StatusStrip1
         '
-        Me.ToolStripStatusLabel2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3, Me.tspb1})
-        Me.ToolStripStatusLabel2.Location = New System.Drawing.Point(0, 449)
-        Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
-        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(642, 22)
-        Me.ToolStripStatusLabel2.TabIndex = 72
-        Me.ToolStripStatusLabel2.Text = "StatusStrip1"
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel3, Me.tspb1})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 449)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(642, 22)
+        Me.StatusStrip1.TabIndex = 72
+        Me.StatusStrip1.Text = "StatusStrip1"
         '
         'ToolStripStatusLabel3
         '
@@ -214,7 +214,7 @@ Partial Class frmMainMonitor
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(642, 471)
-        Me.Controls.Add(Me.ToolStripStatusLabel2)
+        Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.tsp1)
         Me.Controls.Add(Me.msp1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -227,8 +227,8 @@ Partial Class frmMainMonitor
         Me.msp1.PerformLayout()
         Me.tsp1.ResumeLayout(False)
         Me.tsp1.PerformLayout()
-        Me.ToolStripStatusLabel2.ResumeLayout(False)
-        Me.ToolStripStatusLabel2.PerformLayout()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -246,7 +246,7 @@ Partial Class frmMainMonitor
     Friend WithEvents tsbtnRead As System.Windows.Forms.ToolStripButton
     Friend WithEvents tsmiSetAi As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tmrAutoRead As System.Windows.Forms.Timer
-    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tspb1 As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents tmrClr As System.Windows.Forms.Timer

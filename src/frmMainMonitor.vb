@@ -84,7 +84,7 @@ Public Class frmMainMonitor
                     tsbtnRead.Image = My.Resources.pngStop
                     msp1.Enabled = False
                     tspcmbAutoRd.Enabled = False
-                    gpbEnbReadStatus(False)
+                    EnableIntervalControls(False)
                     ' The first read happens at once, so the first values don't wait a full
                     ' interval.
                     Read()
@@ -97,7 +97,7 @@ Public Class frmMainMonitor
                     tspcmbAutoRd.Enabled = True
                     frmMain.timeOutFlag = True
                     tmrAutoRead.Enabled = False
-                    gpbEnbReadStatus(True)
+                    EnableIntervalControls(True)
                     ShowTssl("Stop Auto Read succeeded")
                 End If
             Else
@@ -110,7 +110,7 @@ Public Class frmMainMonitor
             tsbtnRead.Text = "Read"
             msp1.Enabled = True
             tspcmbAutoRd.Enabled = True
-            gpbEnbReadStatus(True)
+            EnableIntervalControls(True)
         Finally
             ' The button stays disabled for the whole handler and is re-enabled on every path,
             ' which stops a second click from interleaving.
@@ -219,7 +219,7 @@ Public Class frmMainMonitor
     ''' <summary>
     ''' This only acts while Auto Read is running. True pauses the timer and False resumes it.
     ''' </summary>
-    Sub PluseAutoRead(ByVal State As Boolean)
+    Sub PauseAutoRead(ByVal State As Boolean)
         If tspcmbAutoRd.Text = "Auto Read" And tsbtnRead.Text = "Stop" Then
             If State Then
                 frmMain.timeOutFlag = True
@@ -230,7 +230,7 @@ Public Class frmMainMonitor
             End If
         End If
     End Sub
-    Private Sub gpbEnbReadStatus(ByVal Enable As Boolean)
+    Private Sub EnableIntervalControls(ByVal Enable As Boolean)
         If Enable Then
             tslbl1.Enabled = True
             tstxtRfhItv.Enabled = True
@@ -296,13 +296,13 @@ Public Class frmMainMonitor
     Private Sub ResizeAiFrm()
         Dim intWidth As Integer = Me.ClientSize.Width - 5
         ' The free height excludes the menu, tool and status bars plus a 5 px margin.
-        Dim intHeight As Integer = Me.ClientSize.Height - Me.msp1.Size.Height - Me.tsp1.Size.Height - Me.ToolStripStatusLabel2.Size.Height - 5
+        Dim intHeight As Integer = Me.ClientSize.Height - Me.msp1.Size.Height - Me.tsp1.Size.Height - Me.StatusStrip1.Size.Height - 5
         m_frmAiMonitor1.Size = New System.Drawing.Size(intWidth, intHeight)
         m_frmAiMonitor1.Location = New System.Drawing.Point(0, 0)
     End Sub
     Private Sub ResizeDiFrm()
         Dim intWidth As Integer = Me.ClientSize.Width - 5
-        Dim intHeight As Integer = Me.ClientSize.Height - Me.msp1.Size.Height - Me.tsp1.Size.Height - Me.ToolStripStatusLabel2.Size.Height - 5
+        Dim intHeight As Integer = Me.ClientSize.Height - Me.msp1.Size.Height - Me.tsp1.Size.Height - Me.StatusStrip1.Size.Height - 5
         m_frmDiMonitor1.Size = New System.Drawing.Size(intWidth, intHeight)
         m_frmDiMonitor1.Location = New System.Drawing.Point(0, 0)
     End Sub
@@ -311,7 +311,7 @@ Public Class frmMainMonitor
             ' For example, client width 642 gives (642 - 5) / 2 = 318.5, which truncates to 318
             ' per window.
             Dim intWidth As Integer = CInt(Fix((Me.ClientSize.Width - 5) / 2))
-            Dim intHeight As Integer = Me.ClientSize.Height - Me.msp1.Size.Height - Me.tsp1.Size.Height - Me.ToolStripStatusLabel2.Size.Height - 5
+            Dim intHeight As Integer = Me.ClientSize.Height - Me.msp1.Size.Height - Me.tsp1.Size.Height - Me.StatusStrip1.Size.Height - 5
             m_frmAiMonitor1.Size = New System.Drawing.Size(intWidth, intHeight)
             m_frmAiMonitor1.Location = New System.Drawing.Point(0, 0)
             m_frmDiMonitor1.Size = New System.Drawing.Size(intWidth, intHeight)
@@ -322,7 +322,7 @@ Public Class frmMainMonitor
             ' digital window one third. For example, 471 - 24 - 25 - 22 - 5 = 395, and 395 / 3 =
             ' 131.67, which truncates to 131. That makes the analog window 262 high and places the
             ' digital window at y = 262.
-            Dim intHeight As Integer = CInt(Fix((Me.ClientSize.Height - Me.msp1.Size.Height - Me.tsp1.Size.Height - Me.ToolStripStatusLabel2.Size.Height - 5) / 3))
+            Dim intHeight As Integer = CInt(Fix((Me.ClientSize.Height - Me.msp1.Size.Height - Me.tsp1.Size.Height - Me.StatusStrip1.Size.Height - 5) / 3))
             m_frmAiMonitor1.Size = New System.Drawing.Size(intWidth, intHeight + intHeight)
             m_frmAiMonitor1.Location = New System.Drawing.Point(0, 0)
             ' The digital window's position is read from the analog window's height, so the analog
@@ -365,9 +365,9 @@ Public Class frmMainMonitor
     Private Sub tspcmbAutoRd_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tspcmbAutoRd.SelectedIndexChanged
         ' The interval only applies to Auto Read, so its controls are disabled in Read Once mode.
         If tspcmbAutoRd.Text = "Read Once" Then
-            gpbEnbReadStatus(False)
+            EnableIntervalControls(False)
         ElseIf tspcmbAutoRd.Text = "Auto Read" Then
-            gpbEnbReadStatus(True)
+            EnableIntervalControls(True)
         End If
     End Sub
 End Class

@@ -33,9 +33,9 @@ Public Class frmRTC
             ' each second.
             If Not dtpModule.Focused Then
                 If ReadRTC() Then
-                    ' DateTimeOutOfRange returns True when the year is within 2000..2063, so only
+                    ' DateTimeInRange is True when the year is within 2000..2063, so only
                     ' an in-range clock value reaches the picker.
-                    If DateTimeOutOfRange() Then
+                    If DateTimeInRange() Then
                         dtpModule.Value = frmMain.dataCfg.RTC
                     Else
                         ' For an out-of-range year, focus moves to the picker, and the focus check
@@ -54,7 +54,7 @@ Public Class frmRTC
         End Try
     End Sub
 
-    Private Sub frmRealTimeClock_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub frmRTC_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         ' Flips the timer on each visibility change, so it runs while shown; this relies on show
         ' and hide events alternating.
         Me.tmrOneSec.Enabled = Not Me.tmrOneSec.Enabled
@@ -76,14 +76,14 @@ Public Class frmRTC
     End Sub
 
 #Region "Save Function"
-    Private Function saveFrmControl(ByVal dtpSetup As System.DateTime) As Boolean
+    Private Function saveFrmControl(ByVal dtmSetup As System.DateTime) As Boolean
         Dim strReceived As String
         Try
-            strReceived = frmMain.SendCommand("WS+CCLK=""" & Func.DateTimeToStr(dtpSetup) & """", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
+            strReceived = frmMain.SendCommand("WS+CCLK=""" & Func.DateTimeToStr(dtmSetup) & """", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
             ' Success only when the reply is exactly the blank-line "+OK" terminator; the cached
             ' RTC is updated only then.
             If strReceived = vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
-                frmMain.dataCfg.RTC = dtpSetup
+                frmMain.dataCfg.RTC = dtmSetup
                 Return True
             Else
                 Return False
@@ -96,21 +96,21 @@ Public Class frmRTC
 
 #End Region
 
-    Private Function DateTimeOutOfRange() As Boolean
-        DateTimeOutOfRange = True
+    Private Function DateTimeInRange() As Boolean
+        DateTimeInRange = True
         If frmMain.dataCfg.RTC.Year < 2000 Then
             ' Limits are shown as 2543 and 2606 when the PC calendar is not Christian, 543 years
             ' ahead of 2000 and 2063.
-            Me.tsslRTC.Text = "Program can't Support  Year Less than " & IIf(Func.CalendaPC() = Func.enmCalenda.Christian, "2000", "2543") & ". Please Set Date & Time Again."
+            Me.tsslRTC.Text = "Program can't Support  Year Less than " & IIf(Func.CalendarPC() = Func.enmCalendar.Christian, "2000", "2543") & ". Please Set Date & Time Again."
             Return False
         ElseIf frmMain.dataCfg.RTC.Year > 2063 Then
-            Me.tsslRTC.Text = "Program can't Support  Year More than " & IIf(Func.CalendaPC() = Func.enmCalenda.Christian, "2063", "2606") & ". Please Set Date & Time Again."
+            Me.tsslRTC.Text = "Program can't Support  Year More than " & IIf(Func.CalendarPC() = Func.enmCalendar.Christian, "2063", "2606") & ". Please Set Date & Time Again."
             Return False
         End If
     End Function
 
     Private Sub RefreshControl()
-        If Not DateTimeOutOfRange() Then Return
+        If Not DateTimeInRange() Then Return
         dtpModule.Value = frmMain.dataCfg.RTC
     End Sub
 
@@ -137,7 +137,7 @@ Public Class frmRTC
         End Try
     End Sub
 
-    Private Sub frmRealTimeClock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmRTC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Text = "Set RealTimeClock - " & frmMain.ProgramName
         With frmMain.dataCfg.ScdSyncTime
             ' 255 means every day; any other value selects weekly.

@@ -3,8 +3,8 @@ Imports Microsoft.Win32
 Public Class frmSelectUSB
 
 
-    Dim HKLM As RegistryKey
-    Dim SUBKY As RegistryKey
+    Dim regUsbBoard As RegistryKey
+    Dim regSubKey As RegistryKey
     Public portName As String
     Public colUsbAvailable As New Collection
 
@@ -13,9 +13,9 @@ Public Class frmSelectUSB
         Try
             ' Collection is 1-based and SelectedIndex is 0-based. Items were added in collection
             ' order, so index + 1 is the chosen key.
-            SUBKY = HKLM.OpenSubKey(colUsbAvailable.Item(cmbSelect.SelectedIndex + 1))
-            SUBKY = SUBKY.OpenSubKey("Device Parameters")
-            portName = SUBKY.GetValue("PortName").ToString()
+            regSubKey = regUsbBoard.OpenSubKey(colUsbAvailable.Item(cmbSelect.SelectedIndex + 1))
+            regSubKey = regSubKey.OpenSubKey("Device Parameters")
+            portName = regSubKey.GetValue("PortName").ToString()
         Catch ex As Exception
             ' On any failed lookup this text becomes the port, and the dialog still returns OK.
             portName = "Not Open Port"
@@ -29,12 +29,12 @@ Public Class frmSelectUSB
 
     Private Sub frmSelectUSB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Select Module. - " & frmMain.ProgramName
-        HKLM = Registry.LocalMachine.OpenSubKey(clsDataCfg.UsbKey)
+        regUsbBoard = Registry.LocalMachine.OpenSubKey(clsDataCfg.UsbKey)
 
         For Each usbSn As String In colUsbAvailable
-            SUBKY = HKLM.OpenSubKey(usbSn)
-            SUBKY = SUBKY.OpenSubKey("Device Parameters")
-            portName = SUBKY.GetValue("PortName").ToString()
+            regSubKey = regUsbBoard.OpenSubKey(usbSn)
+            regSubKey = regSubKey.OpenSubKey("Device Parameters")
+            portName = regSubKey.GetValue("PortName").ToString()
             Me.cmbSelect.Items.Add(usbSn & " : " & portName)
         Next
 

@@ -108,13 +108,13 @@ Public Class ModuleJobsTests
                    Dim frm As frmMain = Ui.Main
                    Using rtc As New frmRTC
                        frm.dataCfg.RTC = New Date(1999, 12, 31)
-                       Assert.False(CBool(Ui.Invoke(rtc, "DateTimeOutOfRange")))
+                       Assert.False(CBool(Ui.Invoke(rtc, "DateTimeInRange")))
                        Assert.Contains("Less than 2000", rtc.tsslRTC.Text)
                        frm.dataCfg.RTC = New Date(2064, 1, 1)
-                       Assert.False(CBool(Ui.Invoke(rtc, "DateTimeOutOfRange")))
+                       Assert.False(CBool(Ui.Invoke(rtc, "DateTimeInRange")))
                        Assert.Contains("More than 2063", rtc.tsslRTC.Text)
                        frm.dataCfg.RTC = New Date(2063, 12, 31)
-                       Assert.True(CBool(Ui.Invoke(rtc, "DateTimeOutOfRange")))
+                       Assert.True(CBool(Ui.Invoke(rtc, "DateTimeInRange")))
                    End Using
                    Assert.Equal("63/12/31,23:59:58", Func.DateTimeToStr(New Date(2063, 12, 31, 23, 59, 58)))
                    Assert.Equal(New Date(2063, 12, 31, 23, 59, 58), Func.StrDateTimeToDate("63/12/31,23:59:58", 2000))
@@ -179,12 +179,12 @@ Public Class ModuleJobsTests
                        Assert.Equal({frm.dataCfg.Ais(1), frm.dataCfg.Ais(2), frm.dataCfg.Ais(3)}, frm.dataCfg.AiRefreshs.ToArray)
                    End Using
                    ' Module > Monitor keeps the interval it had when the box is left with no number.
-                   frm.dataCfg.RfhItvMornitor = 2
+                   frm.dataCfg.RfhItvMonitor = 2
                    Ui.Answering(Sub(f)
                                     CType(f, frmMainMonitor).tstxtRfhItv.Text = "two"
                                     f.Close()
                                 End Sub, Sub() Ui.Invoke(frm, "tsmiMonitor_Click", frm.tsmiMonitor, EventArgs.Empty))
-                   Assert.Equal(2.0F, frm.dataCfg.RfhItvMornitor)
+                   Assert.Equal(2.0F, frm.dataCfg.RfhItvMonitor)
                End Sub)
     End Sub
 

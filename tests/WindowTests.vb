@@ -149,16 +149,16 @@ Public Class WindowTests
                    Try
                        frm.tsptxtTmOut.Text = "1500"
                        frm.dataCfg.AiRefreshs.Clear() : frm.dataCfg.AiRefreshs.Add(frm.dataCfg.Ais(3))
-                       frm.dataCfg.MornitorDi = False : frm.dataCfg.SizeFrmMainMonitor = New Drawing.Size(700, 500)
-                       frm.dataCfg.ReadModeMornitor = "Auto Read" : frm.dataCfg.RfhItvMornitor = 3
+                       frm.dataCfg.MonitorDi = False : frm.dataCfg.SizeFrmMainMonitor = New Drawing.Size(700, 500)
+                       frm.dataCfg.ReadModeMonitor = "Auto Read" : frm.dataCfg.RfhItvMonitor = 3
                        Assert.True(New clsInitialFile().SaveFile())
-                       frm.tsptxtTmOut.Text = "1" : frm.dataCfg.AiRefreshs.Clear() : frm.dataCfg.MornitorDi = True
-                       frm.dataCfg.ReadModeMornitor = "Read Once" : frm.dataCfg.RfhItvMornitor = 1
+                       frm.tsptxtTmOut.Text = "1" : frm.dataCfg.AiRefreshs.Clear() : frm.dataCfg.MonitorDi = True
+                       frm.dataCfg.ReadModeMonitor = "Read Once" : frm.dataCfg.RfhItvMonitor = 1
                        Assert.Empty(Ui.Answering(DialogResult.OK, Sub() Ui.InCulture("de-DE", Sub() Assert.True(New clsInitialFile().OpenFile()))))
                        Assert.Equal("1500", frm.tsptxtTmOut.Text) : Assert.Equal("release", frm.RunningMode)
                        Assert.Equal({frm.dataCfg.Ais(3)}, frm.dataCfg.AiRefreshs.ToArray)
-                       Assert.False(frm.dataCfg.MornitorDi) : Assert.Equal(New Drawing.Size(700, 500), frm.dataCfg.SizeFrmMainMonitor)
-                       Assert.Equal("Auto Read", frm.dataCfg.ReadModeMornitor) : Assert.Equal(3.0F, frm.dataCfg.RfhItvMornitor)
+                       Assert.False(frm.dataCfg.MonitorDi) : Assert.Equal(New Drawing.Size(700, 500), frm.dataCfg.SizeFrmMainMonitor)
+                       Assert.Equal("Auto Read", frm.dataCfg.ReadModeMonitor) : Assert.Equal(3.0F, frm.dataCfg.RfhItvMonitor)
                    Finally
                        IO.File.WriteAllText(path, shipped)
                        Assert.True(New clsInitialFile().OpenFile())
