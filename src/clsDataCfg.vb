@@ -709,8 +709,7 @@ Public Class clsDataCfg
             Return False
 
         Catch ex As Exception
-            Dim strError As String = ex.ToString
-            MessageBox.Show("Error! Func ReadModuleConfig : " & strError, "Error! - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Error! Func ReadModuleConfig : " & ex.ToString, "Error! - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         Finally
 #Region "Close"
@@ -861,11 +860,10 @@ Public Class clsDataCfg
     ''' seconds are dropped. 13:45 gives (13 &lt;&lt; 8) Or 45 = 3373, which is &amp;H0D2D.
     ''' </summary>
     Private Function DtmToUShtScd(ByVal dtmIn As Date) As UInt16
-        Dim ushtMinutes As UInt16, ushtHours As UInt16, ushtReturn As UInt16
+        Dim ushtMinutes As UInt16, ushtHours As UInt16
         ushtMinutes = CUShort(dtmIn.Minute)
         ushtHours = CUShort(dtmIn.Hour) << 8
-        ushtReturn = ushtMinutes Or ushtHours
-        Return ushtReturn
+        Return ushtMinutes Or ushtHours
     End Function
     ''' <summary>
     ''' Reverses DtmToUShtScd onto s_MinDate: 3373 splits into 13 and 45 and gives 1900-01-01
@@ -873,13 +871,12 @@ Public Class clsDataCfg
     ''' a later day, and a low byte of 75 becomes 1 hour 15 minutes.
     ''' </summary>
     Private Function UShtScdToDtm(ByVal scdTime As UInt16) As Date
-        Dim ushtMinutes As UInt16 = Convert.ToUInt16(255), ushtHours As UInt16 = Convert.ToUInt16(255 << 8), tspTime As System.TimeSpan, dtmReturn As DateTime
+        Dim ushtMinutes As UInt16 = Convert.ToUInt16(255), ushtHours As UInt16 = Convert.ToUInt16(255 << 8), tspTime As System.TimeSpan
 
         ushtMinutes = ushtMinutes And scdTime
         ushtHours = (ushtHours And scdTime) >> 8
         tspTime = New System.TimeSpan(ushtHours, ushtMinutes, 0)
-        dtmReturn = s_MinDate + tspTime
-        Return dtmReturn
+        Return s_MinDate + tspTime
     End Function
 
     ''' <summary>
@@ -1670,7 +1667,7 @@ Public Class clsDataCfg
                 Me.xtw.WriteStartElement("Scheduler")
                 With .ScdAverageAi
                     Me.xtw.WriteStartElement("AverageAnalogInputApplication")
-                    Me.AddXmlNode("SchedulerMode", CType(.SchedulerMode, clsScheduler.enmSchedulerMode).ToString)
+                    Me.AddXmlNode("SchedulerMode", .SchedulerMode.ToString)
                     Me.AddXmlNode("DayOfWork", .DayOfWork.ToString)
                     Me.AddXmlNode("RepeatingTime", .RepeatingTime.ToString)
                     ' Written with f_Cul in a fixed day-first format. Func.StrDateTimeToDate must
@@ -1682,7 +1679,7 @@ Public Class clsDataCfg
                 End With
                 With .ScdRecord
                     Me.xtw.WriteStartElement("RecordApplication")
-                    Me.AddXmlNode("SchedulerMode", CType(.SchedulerMode, clsScheduler.enmSchedulerMode).ToString)
+                    Me.AddXmlNode("SchedulerMode", .SchedulerMode.ToString)
                     Me.AddXmlNode("DayOfWork", .DayOfWork.ToString)
                     Me.AddXmlNode("RepeatingTime", .RepeatingTime.ToString)
                     Me.AddXmlNode("StartTime", .StartTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
@@ -1691,7 +1688,7 @@ Public Class clsDataCfg
                 End With
                 With .ScdUpload
                     Me.xtw.WriteStartElement("UploadDataApplication")
-                    Me.AddXmlNode("SchedulerMode", CType(.SchedulerMode, clsScheduler.enmSchedulerMode).ToString)
+                    Me.AddXmlNode("SchedulerMode", .SchedulerMode.ToString)
                     Me.AddXmlNode("DayOfWork", .DayOfWork.ToString)
                     Me.AddXmlNode("RepeatingTime", .RepeatingTime.ToString)
                     Me.AddXmlNode("StartTime", .StartTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
@@ -1700,7 +1697,7 @@ Public Class clsDataCfg
                 End With
                 With .ScdSyncTime
                     Me.xtw.WriteStartElement("SynchronizeTimeApplication")
-                    Me.AddXmlNode("SchedulerMode", CType(.SchedulerMode, clsScheduler.enmSchedulerMode).ToString)
+                    Me.AddXmlNode("SchedulerMode", .SchedulerMode.ToString)
                     Me.AddXmlNode("DayOfWork", .DayOfWork.ToString)
                     Me.AddXmlNode("RepeatingTime", .RepeatingTime.ToString)
                     Me.AddXmlNode("StartTime", .StartTime.ToString("dd/MM/yyyy HH:mm:ss", Me.f_Cul))
@@ -2345,7 +2342,8 @@ Public Class clsDataCfg
             Dim arrTmp(127) As Byte 'temporary Array
             Dim bytArrTmp() As Byte
             Dim i, j, k As Integer  'Index of Array bytArrTmp() del
-            Dim a, c As Integer  'Index of Array bytArrTmp()  Add
+            Dim a As Integer  'Index of Array bytArrTmp()  Add
+
 
             '1. Header File
             a = 0

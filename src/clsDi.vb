@@ -281,7 +281,8 @@ Public Class clsDi
                 Case clsDi.enmDiType.Counter
                     ' m_Point decimals and no digit grouping. For example, 1234.5 with Point 2
                     ' gives "1234.50".
-                    Return CStr(FormatNumber(m_Value, m_Point, , , TriState.False))
+                    Return FormatNumber(m_Value, m_Point, , , TriState.False)
+
                 Case Else
                     Return " - "
             End Select

@@ -50,23 +50,21 @@ Public Class clsScheduler
     '  Year   : 6 bit            (00-63)      0xFC000000
     Private Function DateToIntScd(ByVal dtmIn As Date) As Int32
         Dim savTime, savHour, savDay, savMonth, savYear As Int32
-        Dim intScd As Int32
         '--
         ' bit 0 - 11
-        savTime = CInt(dtmIn.Second)
+        savTime = dtmIn.Second
         ' Each field is shifted to its own bit range and ORed in, e.g. second 45 Or (minute 30 <<
         ' 6 = 1920) gives 1965; hour 8 adds 8 << 12 = 32768.
-        savTime = savTime Or CInt((CInt(dtmIn.Minute) << 6))
+        savTime = savTime Or (dtmIn.Minute << 6)
         '-
-        savHour = CInt(CInt(dtmIn.Hour) << 12) ' bit 12 - 16
-        savDay = CInt(CInt(dtmIn.Day) << 17) ' bit 17 - 21
-        savMonth = CInt(CInt(dtmIn.Month) << 22) ' bit 22 - 25
+        savHour = dtmIn.Hour << 12 ' bit 12 - 16
+        savDay = dtmIn.Day << 17 ' bit 17 - 21
+        savMonth = dtmIn.Month << 22 ' bit 22 - 25
         ' The year is stored as its offset from 2000 in the top 6 bits; milliseconds are not
         ' stored.
-        savYear = CInt(dtmIn.Year - 2000) << 26
+        savYear = (dtmIn.Year - 2000) << 26
         '----
-        intScd = savTime Or savHour Or savDay Or savMonth Or savYear
-        Return intScd
+        Return savTime Or savHour Or savDay Or savMonth Or savYear
         '----
 
     End Function
@@ -75,13 +73,12 @@ Public Class clsScheduler
     ''' Reverses DateToIntScd.
     ''' </summary>
     Private Function IntScdToDate(ByVal scdTime As Int32) As DateTime
-        Dim ScdSec As Int32 = Convert.ToInt32(&H3F)
-        Dim ScdMin As Int32 = Convert.ToInt32(&HFC0)
-        Dim ScdHour As Int32 = Convert.ToInt32(&H1F000)
-        Dim ScdDay As Int32 = Convert.ToInt32(&H3E0000)
-        Dim ScdMonth As Int32 = Convert.ToInt32(&H3C00000)
-        Dim ScdYear As Int32 = Convert.ToInt32(&HFC000000)
-        Dim scdTimeDate As DateTime
+        Dim ScdSec As Int32 = &H3F
+        Dim ScdMin As Int32 = &HFC0
+        Dim ScdHour As Int32 = &H1F000
+        Dim ScdDay As Int32 = &H3E0000
+        Dim ScdMonth As Int32 = &H3C00000
+        Dim ScdYear As Int32 = &HFC000000
         '---
         ScdSec = ScdSec And scdTime
         '--
@@ -92,9 +89,7 @@ Public Class clsScheduler
         ScdYear = (((ScdYear And scdTime) >> 26) And &H3F) + 2000
         ' Argument order is year, month, day, hour, minute, second, millisecond; milliseconds come
         ' back as 0.
-        scdTimeDate = New Date(ScdYear, ScdMonth, ScdDay, ScdHour, ScdMin, ScdSec, 0)
-        '-----
-        Return scdTimeDate
+        Return New Date(ScdYear, ScdMonth, ScdDay, ScdHour, ScdMin, ScdSec, 0)
     End Function
 
     Public Property StopTime() As DateTime
@@ -165,10 +160,11 @@ Public Class clsScheduler
         Set(ByVal Value As enmSchedulerMode)
             ' Only 0 to 2 are accepted; any other value shows a message and keeps the current
             ' mode.
-            If CType(Value, Byte) >= 0 And CType(Value, Byte) <= 2 Then
+            If Value >= enmSchedulerMode.Continuous And Value <= enmSchedulerMode.Appointment Then
                 m_SchedulerMode = Value
             Else
-                MessageBox.Show("Error! Property SchedulerMode : Set value Out Of Range = " & CType(Value, enmSchedulerMode).ToString, strErrTitle, MessageBoxButtons.OK)
+                MessageBox.Show("Error! Property SchedulerMode : Set value Out Of Range = " & Value.ToString,
+ strErrTitle, MessageBoxButtons.OK)
             End If
         End Set
     End Property

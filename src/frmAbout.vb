@@ -44,9 +44,7 @@ Public Class frmAbout
         ' changed.
         frmMain.dataCfg.SerialNumber = txtSerial.Text
         Dim response As String
-        Dim StrHex As String = ""
-
-        StrHex = StrToHex(frmMain.dataCfg.SerialNumber, 4)
+        Dim StrHex As String = StrToHex(frmMain.dataCfg.SerialNumber, 4)
 
         ' Only a reply of exactly "OK" counts as written; the flash save and reboot run only after
         ' it.
@@ -126,8 +124,8 @@ Public Class frmAbout
         frmMain.dataCfg.MacAddressBytArr = bytMac
 
         Dim response As String
-        Dim StrHex As String = ""
-        StrHex = BytArrToHex(frmMain.dataCfg.MacAddressBytArr, False)
+        Dim StrHex As String = BytArrToHex(frmMain.dataCfg.MacAddressBytArr, False)
+
         If frmMain.CropSendCommand("W", "801C0006" & StrHex, 50) <> "OK" Then
             MessageBox.Show("Can't write MaxAddress.", "Write MaxAddress  - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else

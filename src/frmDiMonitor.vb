@@ -39,11 +39,10 @@ Public Class frmDiMonitor
             i = (i + 1)
         Next
 
-        Dim ctrl As clsCtrlDi
         For i = 0 To 23
-            ctrl = New clsCtrlDi(txtVal(i), txtHead(i), txtCfg(i))
-            m_CtrlDis.Add(ctrl)
+            m_CtrlDis.Add(New clsCtrlDi(txtVal(i), txtHead(i), txtCfg(i)))
         Next
+
     End Sub
 
     Public Sub UpdateCtrl()

@@ -497,8 +497,8 @@ Partial Public Class frmMain
             txtMultiDis(.Order).Text = .MultiplyStr
             txtOnLabelDis(.Order).Text = .OnLabel
             txtOffLabelDis(.Order).Text = .OffLabel
-            ' The counter panel is shown only when the Direct type is 1.
-            pnlOnCtDis(.Order).Visible = IIf(.Type(clsDi.enmTypeMode.Direct) = 1, True, False)
+            ' The counter panel is shown only for the Counter type.
+            pnlOnCtDis(.Order).Visible = (.Type(clsDi.enmTypeMode.Direct) = clsDi.enmDiType.Counter)
         End With
     End Sub
     Private Sub RefreshTabDi()

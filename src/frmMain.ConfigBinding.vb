@@ -189,7 +189,7 @@ Partial Public Class frmMain
         trvIO.BeginUpdate()
         'Name 
         For Each ai As clsAi In dataCfg.Ais
-            With CType(ai, clsAi)
+            With ai
                 trvIO.Nodes.Item(.BaseNameShow).Nodes.Item(.BaseNameShow & ".Name").Text = "Name : " & .Name
                 trvIO.Nodes.Item(.BaseNameShow).Nodes.Item(.BaseNameShow & ".Unit").Text = "Unit : " & .Unit : trvIO.Nodes.Item(.BaseNameShow).Nodes.Item(.BaseNameShow & ".Point").Text = "Point : " & .Point.ToString
                 trvIO.Nodes.Item(.BaseNameShow).Nodes.Item(.BaseNameShow & ".Type").Text = "Type : " & .TypeStr : trvIO.Nodes.Item(.BaseNameShow).Nodes.Item(.BaseNameShow & ".MaxIn").Text = "MaxIn : " & .MaxInStr
@@ -200,7 +200,7 @@ Partial Public Class frmMain
         Next
         'Name Di
         For Each di As clsDi In dataCfg.Dis
-            With CType(di, clsDi)
+            With di
                 trvIO.Nodes.Item(.BaseNameShow).Nodes.Item(.BaseNameShow & ".Name").Text = "Name : " & .Name
                 trvIO.Nodes.Item(.BaseNameShow).Nodes.Item(.BaseNameShow & ".Unit").Text = "Unit : " & .UnitStr
                 trvIO.Nodes.Item(.BaseNameShow).Nodes.Item(.BaseNameShow & ".Point").Text = "Point : " & .Point.ToString
@@ -233,7 +233,7 @@ Partial Public Class frmMain
                 txtNameDis(.Order).Text = .Name : txtUnitDis(.Order).Text = .Unit : txtMultiDis(.Order).Text = .MultiplyStr
                 di.RefreshNudPoint2()
                 txtOnLabelDis(.Order).Text = .OnLabel : txtOffLabelDis(.Order).Text = .OffLabel
-                pnlOnCtDis(.Order).Visible = IIf(di(clsDi.enmTypeMode.Direct) = 1, True, False)
+                pnlOnCtDis(.Order).Visible = (di(clsDi.enmTypeMode.Direct) = clsDi.enmDiType.Counter)
             End With
         Next
 #End Region

@@ -28,8 +28,8 @@ Partial Public Class frmMain
         Dim st As String
         ' GetCommandLineArgs also returns the executable path as its first element, and that
         ' element never matches "/u".
-        Dim arr_para() As String = Environment.GetCommandLineArgs()
-        For Each st In arr_para
+        For Each st In Environment.GetCommandLineArgs()
+
             ' Only the text before the first "=" is compared, and it is lower-cased first, so
             ' "/U=..." matches as well.
             Select Case st.Split("="c)(0).ToLower

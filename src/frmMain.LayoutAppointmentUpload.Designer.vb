@@ -1,6 +1,5 @@
 Imports System.IO.Ports
 Imports System.Security.Cryptography
-Imports Client
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

@@ -65,12 +65,11 @@ Partial Public Class frmMain
         If intStoTM = 0 Then
             cmbAvrgTm.Items.Add(0)
         Else
-            Dim tmp As Double
             ' Trial division runs up to the interval itself. TimeOfDay caps the interval at 86,399
             ' seconds, which bounds the loop.
             For i As Integer = 1 To intStoTM
-                tmp = intStoTM Mod i
-                If tmp = 0 Then
+                If intStoTM Mod i = 0 Then
+
                     cmbAvrgTm.Items.Add(i)
                 End If
             Next
@@ -719,13 +718,13 @@ Partial Public Class frmMain
 
     Private Sub tsmRemote_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmRemote.Click
         Dim cli As Client = Nothing
-        Dim port As Decimal = nudRemPort.Value
 
         ' mClientCnt allows one remote session at a time. The client receives clearInstanceNumber,
         ' which resets the count to 0 so a new session can start.
         If mClientCnt = 0 Then
             Try
-                cli = New Client(txtRemoteHostName.Text, txtDatabasePath.Text, port.ToString, "CL28", txtGroupName.Text, txtGroupKey.Text, False, True, True)
+                cli = New Client(txtRemoteHostName.Text, txtDatabasePath.Text, nudRemPort.Value.ToString,
+ "CL28", txtGroupName.Text, txtGroupKey.Text, False, True, True)
                 mClientCnt = 1
             Catch ex As Exception
                 ' If the constructor fails, the count stays at 0 and the form stays enabled.

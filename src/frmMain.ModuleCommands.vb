@@ -10,9 +10,9 @@ Partial Public Class frmMain
                 Try
                     ' If the timeout text is not a number, the old value is restored and the
                     ' connect still goes ahead.
-                    dataCfg.TmOut = Int32.Parse(tsptxtTmOut.Text)
+                    clsDataCfg.TmOut = Int32.Parse(tsptxtTmOut.Text)
                 Catch ex As Exception
-                    tsptxtTmOut.Text = dataCfg.TmOut.ToString
+                    tsptxtTmOut.Text = clsDataCfg.TmOut.ToString
                     MessageBox.Show(ex.Message, "Error! - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ShowTssl("Error : " & ex.Message)
                 End Try
@@ -81,9 +81,9 @@ Partial Public Class frmMain
                 If i = intNumSend And intRem <> 0 Then
                     ' Hex pads to four digits only while the value is below 0x10000; a larger
                     ' index gives a longer field.
-                    Send = SendCommand(strMode, Hex(intSldInx + intCrop * (i - 1)).ToString.PadLeft(4, "0"c) & Hex(intRem).ToString.PadLeft(4, "0"c), -1, -1)
+                    Send = SendCommand(strMode, Hex(intSldInx + intCrop * (i - 1)).PadLeft(4, "0"c) & Hex(intRem).PadLeft(4, "0"c), -1, -1)
                 Else
-                    Send = SendCommand(strMode, Hex(intSldInx + intCrop * (i - 1)).ToString.PadLeft(4, "0"c) & Hex(intCrop).ToString.PadLeft(4, "0"c), -1, -1)
+                    Send = SendCommand(strMode, Hex(intSldInx + intCrop * (i - 1)).PadLeft(4, "0"c) & Hex(intCrop).PadLeft(4, "0"c), -1, -1)
                 End If
                 ' One empty reply makes the whole read return empty, discarding the chunks already
                 ' joined.
@@ -93,13 +93,13 @@ Partial Public Class frmMain
         ElseIf strMode = "W" Then
             For i = 1 To intNumSend
                 If i = intNumSend And intRem <> 0 Then
-                    Send = Hex(intSldInx + intCrop * (i - 1)).ToString.PadLeft(4, "0"c) & _
-                    Hex(intRem).ToString.PadLeft(4, "0"c) & _
+                    Send = Hex(intSldInx + intCrop * (i - 1)).PadLeft(4, "0"c) & _
+                    Hex(intRem).PadLeft(4, "0"c) & _
                     DataDefine.Substring((i - 1) * intCrop * 2, intRem * 2)
                     Send = SendCommand(strMode, Send, -1, -1)
                 Else
-                    Send = Hex(intSldInx + intCrop * (i - 1)).ToString.PadLeft(4, "0"c) & _
-                    Hex(intCrop).ToString.PadLeft(4, "0"c) & _
+                    Send = Hex(intSldInx + intCrop * (i - 1)).PadLeft(4, "0"c) & _
+                    Hex(intCrop).PadLeft(4, "0"c) & _
                     DataDefine.Substring((i - 1) * intCrop * 2, intCrop * 2)
                     Send = SendCommand(strMode, Send, -1, -1)
                 End If
@@ -169,7 +169,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             ShowTssl("Error! Sub tsmiReboot_Click : " & ex.Message)
         End Try
-        ToolStripStatusLabel3.Text = dataCfg.Model & " is Rebootting. Please Wait ."
+        ToolStripStatusLabel3.Text = clsDataCfg.Model & " is Rebootting. Please Wait ."
         ' Wait for the module to restart before reopening the port.
         Delay(20000, True)
         MessageBox.Show("Successfully. Reboot Module.", "Reboot Module  - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -244,7 +244,7 @@ OUT:
         Cursor = Cursors.WaitCursor
         EnableFrm(False)
         Try
-            sfdCfg.Filter = dataCfg.Model & " Config Files ( *.xml )|*.xml"
+            sfdCfg.Filter = clsDataCfg.Model & " Config Files ( *.xml )|*.xml"
             If sfdCfg.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' Exit Sub inside the Try still runs Finally, so the form is re-enabled.
                 If SaveFrmControl() = False Then Exit Sub
@@ -307,7 +307,7 @@ OUT:
         ' the reopen worked.
         tsbCon.Enabled = False
         ClosePort()
-        ToolStripStatusLabel3.Text = dataCfg.Model & " is rebootting. Please wait..."
+        ToolStripStatusLabel3.Text = clsDataCfg.Model & " is rebootting. Please wait..."
         Delay(20000, True)
         MessageBox.Show("Successfully. Write SerialNumber.", "Write SerialNumber - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         ShowTssl("Successfully. Write SerialNumber.")
@@ -471,7 +471,7 @@ OUT:
         Dim Data_Com, DataReceived, DataReceivedTemp, StrTMP, CodeHead As String
         Try
             'SetUp using SaveFileDialog control
-            sfdl1.Filter = dataCfg.Model & " Data Files ( *.CSV )|*.csv"
+            sfdl1.Filter = clsDataCfg.Model & " Data Files ( *.CSV )|*.csv"
             If sfdl1.ShowDialog <> Windows.Forms.DialogResult.OK Then
                 ShowTssl("Cancel by user.")
                 Return False
@@ -516,7 +516,7 @@ OUT:
             End If
             ToolStripStatusLabel3.Text = "Send(" & DataReceivedTemp & ") => "
 
-            tmrTmOut.Interval = dataCfg.TmOut
+            tmrTmOut.Interval = clsDataCfg.TmOut
             timeOutFlag = False
             tmrTmOut.Enabled = True
             DataReceived = ""

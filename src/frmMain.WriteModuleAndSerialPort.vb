@@ -238,12 +238,11 @@ goExit:
 
                 Dim regBase1 As Microsoft.Win32.RegistryKey
                 Dim regBase2 As Microsoft.Win32.RegistryKey
-                Dim strCom As String
 
                 regBase1 = regUsbBoard.OpenSubKey(frmUsbAvailable.colUsbAvailable(1))
                 regBase2 = regBase1.OpenSubKey("Device Parameters")
-                strCom = regBase2.GetValue("PortName").ToString
-                strSelectedPort = strCom
+                strSelectedPort = regBase2.GetValue("PortName").ToString
+
             Else
                 If frmUsbAvailable.ShowDialog = Windows.Forms.DialogResult.OK Then
                     strSelectedPort = frmUsbAvailable.portName

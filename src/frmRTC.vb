@@ -1,6 +1,4 @@
 Public Class frmRTC
-    Private Delegate Sub WriteClickHandler(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    Private writeClick As WriteClickHandler
 
     Public Shared Function ReadRTC() As Boolean
         Dim strTemp As String
@@ -196,8 +194,8 @@ Public Class frmRTC
         Select Case e.KeyCode
             Case Keys.Enter
                 ' Enter writes the current value just as the Write button does.
-                writeClick = New WriteClickHandler(AddressOf btnWrite_Click)
-                writeClick.Invoke(sender, e)
+                btnWrite_Click(sender, e)
+
                 btnWrite.Focus()
         End Select
     End Sub
