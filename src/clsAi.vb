@@ -6,7 +6,7 @@ Public Class clsAi
     ''' 27 entries, indexed by enmAiType value 0 to 26. A new type needs both a larger bound and its
     ''' rows in the constructor.
     ''' </summary>
-    Public Shared SelectAiCmb(26) As stcAlgSelect
+    Public Shared SelectAiCmb(enmAiType.Gain_1_Type) As stcAlgSelect
     Public Structure stcAlgSelect
         Dim name As String
         Dim type As enmAiType
@@ -769,7 +769,7 @@ Public Class clsAi
                     End Select
                 ElseIf Mode = .Direct Then
                     ' Accepts any enmAiType value from 0 to 26.
-                    If value >= 0 And value <= 26 Then
+                    If value >= enmAiType.NotUse And value <= enmAiType.Gain_1_Type Then
                         m_Type = value
                     Else
                         MessageBox.Show("Error! Property Ai.Type : Set value (DirectMode) Out Of Range = " & value.ToString, strErrTitle, MessageBoxButtons.OK)

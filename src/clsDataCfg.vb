@@ -1403,7 +1403,7 @@ Public Class clsDataCfg
         Set(ByVal value As enmEnable)
             ' enmEnable is a Byte, so only 0 and 1 pass. Other values show a message and keep the
             ' old setting.
-            If value >= 0 And value <= 1 Then
+            If value >= enmEnable.Disable And value <= enmEnable.Enable Then
                 Me.m_EnableDHCP = value
             Else
                 MessageBox.Show("Error! Property EnableDHCP : Set value Incorrect.", strErrTitle, MessageBoxButtons.OK)
@@ -1415,7 +1415,7 @@ Public Class clsDataCfg
             Return Me.m_EnableDNS
         End Get
         Set(ByVal value As enmEnable)
-            If value >= 0 And value <= 1 Then
+            If value >= enmEnable.Disable And value <= enmEnable.Enable Then
                 Me.m_EnableDNS = value
             Else
                 MessageBox.Show("Error! Property EnableDNS : Set value Incorrect.", strErrTitle, MessageBoxButtons.OK)
@@ -1427,7 +1427,7 @@ Public Class clsDataCfg
             Return Me.m_EnableUserDNS
         End Get
         Set(ByVal value As enmEnable)
-            If value >= 0 And value <= 1 Then
+            If value >= enmEnable.Disable And value <= enmEnable.Enable Then
                 Me.m_EnableUserDNS = value
             Else
                 MessageBox.Show("Error! Property EnableUserDNS : Set value Incorrect.", strErrTitle, MessageBoxButtons.OK)
@@ -1439,7 +1439,7 @@ Public Class clsDataCfg
             Return Me.m_PhyEthernetLnkStatus
         End Get
         Set(ByVal value As enmLinkStatus)
-            If value >= 0 And value <= 1 Then
+            If value >= enmLinkStatus.Down And value <= enmLinkStatus.On_ Then
                 Me.m_PhyEthernetLnkStatus = value
             Else
                 MessageBox.Show("Error! Property PhyEthernetLnkStatus : Set value Incorrect.", strErrTitle, MessageBoxButtons.OK)
@@ -1476,7 +1476,7 @@ Public Class clsDataCfg
         Set(ByVal value As Byte)
             Select Case Mode
                 Case enmPropertyMode.Direct
-                    If value >= 0 And value <= 10 Then
+                    If value >= enmStatusSocket.Unuse And value <= enmStatusSocket.Establish Then
                         Me.m_StatusSocket = value
                     Else
                         MessageBox.Show("Error! Property StatusSocket : Set value Incorrect.", strErrTitle, MessageBoxButtons.OK)

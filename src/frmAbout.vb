@@ -53,13 +53,13 @@ Public Class frmAbout
         Else
             ' The save must succeed before the reboot is sent, and each step wants exactly blank
             ' line, "+OK", blank line.
-            response = frmMain.SendCommand("WS+SVCFG", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-            If response <> vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
+            response = frmMain.SendCommand("WS+SVCFG", -1, clsDataCfg.DlmRead, vbCr)
+            If response <> clsDataCfg.DlmRead Then
                 MessageBox.Show("Can't Save to flash.", "Write SerialNumber  - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 frmMain.ShowTssl("Can't Save to flash.")
             Else
-                response = frmMain.SendCommand("WS+REST", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-                If response <> vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
+                response = frmMain.SendCommand("WS+REST", -1, clsDataCfg.DlmRead, vbCr)
+                If response <> clsDataCfg.DlmRead Then
                     MessageBox.Show("Can't Reboot Module.", "Write SerialNumber  - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     frmMain.ShowTssl("Can't Reboot Module.")
                 Else
@@ -129,13 +129,13 @@ Public Class frmAbout
         If frmMain.CropSendCommand("W", "801C0006" & StrHex, 50) <> "OK" Then
             MessageBox.Show("Can't write MaxAddress.", "Write MaxAddress  - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            response = frmMain.SendCommand("WS+SVCFG", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-            If response <> vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
+            response = frmMain.SendCommand("WS+SVCFG", -1, clsDataCfg.DlmRead, vbCr)
+            If response <> clsDataCfg.DlmRead Then
                 MessageBox.Show("Can't Save to flash.", "Write MaxAddress  - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 frmMain.ShowTssl("Can't Save to flash.")
             Else
-                response = frmMain.SendCommand("WS+REST", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-                If response <> vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
+                response = frmMain.SendCommand("WS+REST", -1, clsDataCfg.DlmRead, vbCr)
+                If response <> clsDataCfg.DlmRead Then
                     MessageBox.Show("Can't Reboot Module.", "Write MaxAddress  - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     frmMain.ShowTssl("Can't Reboot Module.")
                 Else

@@ -131,9 +131,9 @@ Public Class frmAiCalibrate
             ' Polling stops first so no value read is sent while the save runs.
             tmrValue.Enabled = False
             Dim strReturn As String
-            strReturn = frmMain.SendCommand("WS+SVCFG", -1, ChrW(13) & ChrW(10) & ChrW(13) & ChrW(10) & "+OK" & ChrW(13) & ChrW(10) & ChrW(13) & ChrW(10), ChrW(13))
+            strReturn = frmMain.SendCommand("WS+SVCFG", -1, clsDataCfg.DlmRead, vbCr)
             ' The save counts as successful only when the reply matches this exact text.
-            If strReturn = ChrW(13) & ChrW(10) & ChrW(13) & ChrW(10) & "+OK" & ChrW(13) & ChrW(10) & ChrW(13) & ChrW(10) Then
+            If strReturn = clsDataCfg.DlmRead Then
                 frmMain.ShowTssl("Save Setting OK")
                 Me.Close()
             Else

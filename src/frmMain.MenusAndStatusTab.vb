@@ -342,7 +342,7 @@ Partial Public Class frmMain
 
                 Dim RecStatus As String
                 Dim ans As Integer = 0
-                RecStatus = SendCommand("WS+BINFL=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
+                RecStatus = SendCommand("WS+BINFL=?", 1000, clsDataCfg.DlmRead, vbCr)
                 If Not RecStatus.Contains("OK") Then
                     Throw New Exception("Read number of record fail")
                 End If
@@ -359,7 +359,7 @@ Partial Public Class frmMain
 
                 ' This query has no "=". The total shown is the sum of both replies, so 120 and 30
                 ' give 150, while txtNumRec shows only the first value.
-                RecStatus = SendCommand("WS+BINFL?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
+                RecStatus = SendCommand("WS+BINFL?", 1000, clsDataCfg.DlmRead, vbCr)
                 If Not RecStatus.Contains("OK") Then
                     Throw New Exception("Read number of record fail")
                 End If
@@ -429,8 +429,8 @@ Partial Public Class frmMain
         StaClear = CMDClear & ": "
         ' The record count from "+BINFL=?" is sent back unchanged as the argument of "+BINFM". A
         ' reply of "+BINFL: 57\r\n\r\n+OK\r\n\r\n" makes the command "WS+BINFM=57".
-        RecStatus = SendCommand("WS" & CMDClear & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If Not RecStatus.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+        RecStatus = SendCommand("WS" & CMDClear & "=?", 1000, clsDataCfg.DlmRead, vbCr)
+        If Not RecStatus.EndsWith(clsDataCfg.DlmRead) Then
             MessageBox.Show("Can't check data record.")
             Return
         End If
@@ -442,14 +442,14 @@ Partial Public Class frmMain
         RecStatus = RecStatus.Remove(0, StaClear.Count)
         ' Here the value is cut at the full "+OK" terminator, not at the first CR. It must
         ' therefore be the only text between the prefix and the terminator.
-        RecStatus = RecStatus.Remove(RecStatus.IndexOf(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf))
+        RecStatus = RecStatus.Remove(RecStatus.IndexOf(clsDataCfg.DlmRead))
 
         'Set data base operating status to zero
         'Set Existing Record to zero
         CMDClear = "+BINFM"
         StaClear = CMDClear & ":" & vbCrLf
-        RecStatus = SendCommand("WS" & CMDClear & "=" & RecStatus, 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If Not RecStatus.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+        RecStatus = SendCommand("WS" & CMDClear & "=" & RecStatus, 1000, clsDataCfg.DlmRead, vbCr)
+        If Not RecStatus.EndsWith(clsDataCfg.DlmRead) Then
             MessageBox.Show("Can't clear data record.")
             Return
         Else
@@ -478,8 +478,8 @@ Partial Public Class frmMain
 
         CMDRead = "+LOGFL"
         StaRead = CMDRead & ": "
-        RecStatus = SendCommand("WS" & CMDRead & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If Not RecStatus.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+        RecStatus = SendCommand("WS" & CMDRead & "=?", 1000, clsDataCfg.DlmRead, vbCr)
+        If Not RecStatus.EndsWith(clsDataCfg.DlmRead) Then
             MessageBox.Show("Can't check data record.")
             Return
         End If
@@ -492,7 +492,7 @@ Partial Public Class frmMain
         ' 3\r\n\r\n+OK\r\n\r\n" leaves "3". A result of "0" ends the method before any entry is
         ' requested.
         RecStatus = RecStatus.Remove(0, StaRead.Count)
-        RecStatus = RecStatus.Remove(RecStatus.IndexOf(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf))
+        RecStatus = RecStatus.Remove(RecStatus.IndexOf(clsDataCfg.DlmRead))
 
         If RecStatus = "0" Then
             MessageBox.Show("Logger state is empty.")
@@ -549,11 +549,11 @@ Partial Public Class frmMain
                         ' arrived. The "+LOGFL:" header and its CRLF are cut out, and the text up
                         ' to the terminator is appended as one line. For example,
                         ' "+LOGFL:\r\nentry\r\n\r\n+OK\r\n\r\n" adds "entry".
-                        If strTmp.Contains("" & vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf & "") Then
+                        If strTmp.Contains(clsDataCfg.DlmRead) Then
                             If strTmp.Contains(StaRead) Then
                                 strTmp = strTmp.Remove(strTmp.IndexOf(StaRead), StaRead.Length)
                             End If
-                            strTmp = strTmp.Remove(strTmp.IndexOf(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf))
+                            strTmp = strTmp.Remove(strTmp.IndexOf(clsDataCfg.DlmRead))
                             flagLoopWh = True
                             txtLogger.Text += strTmp
                             txtLogger.Text += vbCrLf
@@ -629,8 +629,8 @@ Partial Public Class frmMain
 
         CMDClear = "+LOGFL"
         StaClear = CMDClear & ": "
-        RecStatus = SendCommand("WS" & CMDClear & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If Not RecStatus.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+        RecStatus = SendCommand("WS" & CMDClear & "=?", 1000, clsDataCfg.DlmRead, vbCr)
+        If Not RecStatus.EndsWith(clsDataCfg.DlmRead) Then
             MessageBox.Show("Can't check data record.")
             Return
         End If
@@ -642,13 +642,13 @@ Partial Public Class frmMain
         ' This follows the same sequence as clearing records: the "+LOGFL=?" count is sent back as
         ' "WS+LOGFM=<count>", for example "WS+LOGFM=3".
         RecStatus = RecStatus.Remove(0, StaClear.Count)
-        RecStatus = RecStatus.Remove(RecStatus.IndexOf(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf))
+        RecStatus = RecStatus.Remove(RecStatus.IndexOf(clsDataCfg.DlmRead))
 
         'Set Existing Record to zero
         CMDClear = "+LOGFM"
         StaClear = CMDClear & ":" & vbCrLf
-        RecStatus = SendCommand("WS" & CMDClear & "=" & RecStatus, 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If Not RecStatus.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+        RecStatus = SendCommand("WS" & CMDClear & "=" & RecStatus, 1000, clsDataCfg.DlmRead, vbCr)
+        If Not RecStatus.EndsWith(clsDataCfg.DlmRead) Then
             MessageBox.Show("Can't clear data record.")
             Return
         Else

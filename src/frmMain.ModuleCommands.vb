@@ -125,7 +125,7 @@ Partial Public Class frmMain
         ' Commands starting with "WS" are sent as a full line and must end with the CRLF CRLF
         ' "+OK" CRLF CRLF marker. Anything else goes out in the "" mode as data.
         If txtSend.Text.StartsWith("WS") Or txtSend.Text.StartsWith("ws") Then
-            SendCommand(txtSend.Text, -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
+            SendCommand(txtSend.Text, -1, clsDataCfg.DlmRead, vbCr)
         Else
             SendCommand("", txtSend.Text, -1, -1)
         End If
@@ -156,8 +156,8 @@ Partial Public Class frmMain
         pnlBase.Enabled = False
         ' The port is closed only after the module confirms the reboot command. Without that
         ' confirmation it stays open and nothing else is done.
-        strRead = SendCommand("WS+REST", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If strRead <> vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
+        strRead = SendCommand("WS+REST", -1, clsDataCfg.DlmRead, vbCr)
+        If strRead <> clsDataCfg.DlmRead Then
             MessageBox.Show("Can't Reboot Module.", "Reboot Module  - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             ShowTssl("Can't Reboot Module.")
             GoTo OUT
@@ -291,14 +291,14 @@ OUT:
         End If
         ' The write, the save and the reboot each wait for the previous step to succeed. Stopping
         ' early skips the reboot and the port close.
-        ReturnStr = SendCommand("WS+SVCFG", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If ReturnStr <> vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
+        ReturnStr = SendCommand("WS+SVCFG", -1, clsDataCfg.DlmRead, vbCr)
+        If ReturnStr <> clsDataCfg.DlmRead Then
             MessageBox.Show("Can't save module.", "Write SerialNumber - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             ShowTssl("Can't save module.")
             GoTo Out
         End If
-        ReturnStr = SendCommand("WS+REST", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If ReturnStr <> vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
+        ReturnStr = SendCommand("WS+REST", -1, clsDataCfg.DlmRead, vbCr)
+        If ReturnStr <> clsDataCfg.DlmRead Then
             MessageBox.Show("Can't reboot module.", "Write SerialNumber - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             ShowTssl("Can't reboot module.")
             GoTo Out
@@ -425,8 +425,8 @@ Out:
             End If
             ' The sync starts only after the module acknowledges the command. Progress then comes
             ' through DataReceived.
-            ReturnStr = SendCommand(CommandNDVC, -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-            If ReturnStr <> vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
+            ReturnStr = SendCommand(CommandNDVC, -1, clsDataCfg.DlmRead, vbCr)
+            If ReturnStr <> clsDataCfg.DlmRead Then
                 MessageBox.Show("Can not synchronize database.", "Synchronize database - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 GoTo OUT
             End If
@@ -481,8 +481,8 @@ OUT:
             ' from 0 up to that number.
             CodeHead = "+BINFL"
             StrTMP = CodeHead & ": "
-            DataReceived = SendCommand("WS" & CodeHead & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-            If DataReceived.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) = False Then
+            DataReceived = SendCommand("WS" & CodeHead & "=?", 1000, clsDataCfg.DlmRead, vbCr)
+            If DataReceived.EndsWith(clsDataCfg.DlmRead) = False Then
                 MessageBox.Show("Can't save data.", "Save Data - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End If
@@ -495,7 +495,7 @@ OUT:
             DataReceived = DataReceived.Remove(0, StrTMP.Count)
             ' IndexOf cuts at the first marker. EndsWith above guarantees one exists, so Remove
             ' does not throw.
-            DataReceived = DataReceived.Remove(DataReceived.IndexOf(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf))
+            DataReceived = DataReceived.Remove(DataReceived.IndexOf(clsDataCfg.DlmRead))
             'Test So mau du lieu
             If DataReceived = "0" Then
                 MessageBox.Show("Data unavailable", "Load data - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -534,14 +534,14 @@ OUT:
                 End If
                 ' The loop ends on the end marker or when timeOutFlag is set. The check after the
                 ' loop tells the two apart.
-                If DataReceived.Contains(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+                If DataReceived.Contains(clsDataCfg.DlmRead) Then
                     Exit Do
                 End If
                 ' Keeps the form painting and lets the timer tick set timeOutFlag during the loop.
                 Application.DoEvents()
             Loop
             tmrTmOut.Enabled = False
-            If DataReceived.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) = False Then
+            If DataReceived.EndsWith(clsDataCfg.DlmRead) = False Then
                 MessageBox.Show("Can't save data.", "Save Data - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End If
@@ -550,7 +550,7 @@ OUT:
                 Return False
             End If
             DataReceived = DataReceived.Remove(0, StrTMP.Count)
-            DataReceived = DataReceived.Remove(DataReceived.IndexOf(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf))
+            DataReceived = DataReceived.Remove(DataReceived.IndexOf(clsDataCfg.DlmRead))
             ' FileMode.Create replaces any existing file. Finally closes the writer even on the
             ' Return paths.
             With New System.IO.StreamWriter(New System.IO.FileStream(sfdl1.FileName, System.IO.FileMode.Create))

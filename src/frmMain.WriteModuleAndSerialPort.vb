@@ -30,8 +30,8 @@ Partial Public Class frmMain
 
         strCmd = "+BINFL"
         strReplyHead = strCmd & ": "
-        strResp = SendCommand("WS" & strCmd & "=?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If Not strResp.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+        strResp = SendCommand("WS" & strCmd & "=?", 1000, clsDataCfg.DlmRead, vbCr)
+        If Not strResp.EndsWith(clsDataCfg.DlmRead) Then
             MessageBox.Show("Can't check data record.")
             Exit Sub
         End If
@@ -40,7 +40,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
         strResp = strResp.Remove(0, strReplyHead.Count)
-        strResp = strResp.Remove(strResp.IndexOf(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf))
+        strResp = strResp.Remove(strResp.IndexOf(clsDataCfg.DlmRead))
         If strResp <> "0" Then
             Dim msg As MsgBoxResult = MsgBox("There are some record data. Do you want to clear these data before writing config? If you want to save these data, please click cancel.", MsgBoxStyle.YesNoCancel)
             If msg = MsgBoxResult.Cancel Then
@@ -48,8 +48,8 @@ Partial Public Class frmMain
             ElseIf msg = MsgBoxResult.Yes Then
                 strCmd = "+BINFM"
                 strReplyHead = strCmd & ":" & vbCrLf
-                strResp = SendCommand("WS" & strCmd & "=" & strResp, 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-                If Not strResp.EndsWith(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+                strResp = SendCommand("WS" & strCmd & "=" & strResp, 1000, clsDataCfg.DlmRead, vbCr)
+                If Not strResp.EndsWith(clsDataCfg.DlmRead) Then
                     MessageBox.Show("Can't clear data record.")
                     Exit Sub
                 End If
@@ -110,16 +110,16 @@ Partial Public Class frmMain
         End If
         If dataCfg.AbortAccept Then GoTo goExit
 
-        strRtn = SendCommand("WS+SVCFG", , vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If Not strRtn.Contains(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+        strRtn = SendCommand("WS+SVCFG", , clsDataCfg.DlmRead, vbCr)
+        If Not strRtn.Contains(clsDataCfg.DlmRead) Then
             MessageBox.Show("Can't save module.", "Write Module - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             ShowTssl("Can't save module.")
 
             GoTo goExit
         End If
 
-        strRtn = SendCommand("WS+REST", , vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
-        If Not strRtn.Contains(vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf) Then
+        strRtn = SendCommand("WS+REST", , clsDataCfg.DlmRead, vbCr)
+        If Not strRtn.Contains(clsDataCfg.DlmRead) Then
             MessageBox.Show("Can't reboot module.", "Write Module - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             ShowTssl("Can't reboot module.")
             GoTo goExit
@@ -317,7 +317,7 @@ goExit:
     ''' <remarks>Short Mode</remarks>
     Public Function SendCommand(ByVal strOut As String, _
                                 Optional ByVal TmOut As Integer = -1,
-                                Optional ByVal strReadEnd As String = vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf,
+                                Optional ByVal strReadEnd As String = clsDataCfg.DlmRead,
                                 Optional ByVal strSendEnd As String = vbCr) As String
         Dim strTemp As String = ""
         Dim strReadAll As String = ""

@@ -3,7 +3,7 @@ Public Class frmRTC
     Public Shared Function ReadRTC() As Boolean
         Dim strTemp As String
         Try
-            strTemp = frmMain.SendCommand("WS+CCLK?", 1000, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
+            strTemp = frmMain.SendCommand("WS+CCLK?", 1000, clsDataCfg.DlmRead, vbCr)
             ' Keeps the text between the first pair of double quotes; a reply without a quote
             ' throws, which is caught and returned as False.
             strTemp = strTemp.Split(New [Char]() {""""c})(1)
@@ -77,10 +77,10 @@ Public Class frmRTC
     Private Function saveFrmControl(ByVal dtmSetup As System.DateTime) As Boolean
         Dim strReceived As String
         Try
-            strReceived = frmMain.SendCommand("WS+CCLK=""" & Func.DateTimeToStr(dtmSetup) & """", -1, vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf, vbCr)
+            strReceived = frmMain.SendCommand("WS+CCLK=""" & Func.DateTimeToStr(dtmSetup) & """", -1, clsDataCfg.DlmRead, vbCr)
             ' Success only when the reply is exactly the blank-line "+OK" terminator; the cached
             ' RTC is updated only then.
-            If strReceived = vbCrLf & vbCrLf & "+OK" & vbCrLf & vbCrLf Then
+            If strReceived = clsDataCfg.DlmRead Then
                 frmMain.dataCfg.RTC = dtmSetup
                 Return True
             Else
