@@ -67,12 +67,12 @@ Public Class clsDataCfg
 #End Region
 
 #Region "Variable private"
-    'el1
+    'Module identity
     Private Shared s_Model As String
     Private m_Version As String
     Private m_SerialNumber As String
     Private m_MacAddress() As Byte
-    'el2
+    'Network config
     Private m_LocalHostName As String
     Private m_LocalIP() As Byte
     Private m_DefaultGateway() As Byte
@@ -82,10 +82,10 @@ Public Class clsDataCfg
     Private m_EnableDHCP As enmEnable
     Private m_EnableDNS As enmEnable
     Private m_EnableUserDNS As enmEnable
-    'el3
+    'Link and socket status
     Private m_PhyEthernetLnkStatus As enmLinkStatus
     Private m_StatusSocket As enmStatusSocket
-    'db1
+    'Database
     Private m_DatabasePath As String
     Private m_DeviceName As String
     Private m_GroupName As String
@@ -93,17 +93,17 @@ Public Class clsDataCfg
     Private m_AutoTableName As Byte
     Private m_TableName As String
     Private m_TagNumbers As List(Of Byte)
-    'script1
+    'Scripts
     Private m_MaxTransferPerConnect As UInt32
     Private m_UploadDataScript As String
     Private m_StepTestScript As String
     Private m_SyncTimeScript As String
     Private m_FutureAppScript As String
-    'Remote Host1
+    'Remote host
     Private m_RemoteHostName As String
     Private m_RemoteIP() As Byte
     Private m_RemotePort As UInt16
-    'sch1
+    'Schedulers and channels
     Private m_ScdAverageAi As clsScheduler
     Private m_ScdRecord As clsScheduler
     Private m_ScdUpload As clsScheduler
@@ -127,7 +127,7 @@ Public Class clsDataCfg
     Private m_MonitorDi As Boolean
     Private m_ReadModeMonitor As String
     Private m_RfhItvMonitor As Single
-    'eth1.1
+    'Network status
     Private m_LocalIPSta() As Byte
     Private m_DefaultGatewaySta() As Byte
     Private m_NetmaskSta() As Byte
@@ -2091,8 +2091,8 @@ Public Class clsDataCfg
 
 #Region "Function public: File .hex"
 
-    'eth1.1
-    'eth1.2
+    'Network status
+
 
     Public Property LocalIPStaBytArr() As Byte()
         Get

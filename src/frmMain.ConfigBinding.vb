@@ -10,10 +10,8 @@ Partial Public Class frmMain
     Public Shared ReadOnly ProgramName As String
     Public Shared ReadOnly ProgramVersion As String = My.Application.Info.Version.ToString
 
-#Region "Variants and Controls Dynamic"
-#End Region
+#Region "Function read config and save Control"
 
-#Region "Function read xml config ville"
     Private Sub tsmiRead_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiRead.Click, tsbRead.Click
         Cursor = Cursors.WaitCursor : pnlBase.Enabled = False
         Try

@@ -174,8 +174,7 @@ Partial Public Class frmMain
         Delay(20000, True)
         MessageBox.Show("Successfully. Reboot Module.", "Reboot Module  - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         ShowTssl("Successfully. Reboot Module.")
-' The open is tried twice. If the port ends up open, the module settings are read again.
-Re_Open:
+        ' The open is tried twice. If the port ends up open, the module settings are read again.
         Try
             SerialPort1.Open()
         Catch ex As Exception
@@ -189,8 +188,8 @@ Re_Open:
         Finally
             If SerialPort1.IsOpen Then tsmiRead_Click(Nothing, Nothing)
         End Try
-        GoTo OUT
 OUT:
+
         pnlBase.Enabled = True
         Cursor = Cursors.Default
     End Sub
@@ -311,7 +310,6 @@ OUT:
         Delay(20000, True)
         MessageBox.Show("Successfully. Write SerialNumber.", "Write SerialNumber - " & ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         ShowTssl("Successfully. Write SerialNumber.")
-Re_Open:
         Try
             SerialPort1.Open()
         Catch ex As Exception
