@@ -268,9 +268,10 @@ Public Class clsDi
     End Property
     Private ReadOnly Property LabelValue() As String
         Get
-            ' Comparing the Single with False treats False as 0, so only a value of exactly 0
-            ' shows OffLabel; any other value, negative ones included, shows OnLabel.
-            If m_Value = False Then Return OffLabel Else Return OnLabel
+            ' Only a value of exactly 0 shows OffLabel; any other value, negative ones included,
+            ' shows OnLabel.
+            If m_Value = 0 Then Return OffLabel Else Return OnLabel
+
         End Get
     End Property
     ReadOnly Property ValueStr() As String
