@@ -2093,7 +2093,6 @@ Public Class clsDataCfg
 
     'Network status
 
-
     Public Property LocalIPStaBytArr() As Byte()
         Get
             Return m_LocalIPSta
@@ -2343,7 +2342,6 @@ Public Class clsDataCfg
             Dim bytArrTmp() As Byte
             Dim i, j, k As Integer  'Index of Array bytArrTmp() del
             Dim a As Integer  'Index of Array bytArrTmp()  Add
-
 
             '1. Header File
             a = 0

@@ -271,7 +271,6 @@ Public Class clsDi
             ' Only a value of exactly 0 shows OffLabel; any other value, negative ones included,
             ' shows OnLabel.
             If m_Value = 0 Then Return OffLabel Else Return OnLabel
-
         End Get
     End Property
     ReadOnly Property ValueStr() As String
@@ -283,7 +282,6 @@ Public Class clsDi
                     ' m_Point decimals and no digit grouping. For example, 1234.5 with Point 2
                     ' gives "1234.50".
                     Return FormatNumber(m_Value, m_Point, , , TriState.False)
-
                 Case Else
                     Return " - "
             End Select

@@ -163,8 +163,7 @@ Public Class clsScheduler
             If Value >= enmSchedulerMode.Continuous And Value <= enmSchedulerMode.Appointment Then
                 m_SchedulerMode = Value
             Else
-                MessageBox.Show("Error! Property SchedulerMode : Set value Out Of Range = " & Value.ToString,
- strErrTitle, MessageBoxButtons.OK)
+                MessageBox.Show("Error! Property SchedulerMode : Set value Out Of Range = " & Value.ToString, strErrTitle, MessageBoxButtons.OK)
             End If
         End Set
     End Property

@@ -125,7 +125,6 @@ Public Class frmAbout
 
         Dim response As String
         Dim StrHex As String = BytArrToHex(frmMain.dataCfg.MacAddressBytArr, False)
-
         If frmMain.CropSendCommand("W", "801C0006" & StrHex, 50) <> "OK" Then
             MessageBox.Show("Can't write MaxAddress.", "Write MaxAddress  - " & frmMain.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else

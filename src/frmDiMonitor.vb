@@ -42,7 +42,6 @@ Public Class frmDiMonitor
         For i = 0 To 23
             m_CtrlDis.Add(New clsCtrlDi(txtVal(i), txtHead(i), txtCfg(i)))
         Next
-
     End Sub
 
     Public Sub UpdateCtrl()

@@ -29,7 +29,6 @@ Partial Public Class frmMain
         ' GetCommandLineArgs also returns the executable path as its first element, and that
         ' element never matches "/u".
         For Each st In Environment.GetCommandLineArgs()
-
             ' Only the text before the first "=" is compared, and it is lower-cased first, so
             ' "/U=..." matches as well.
             Select Case st.Split("="c)(0).ToLower

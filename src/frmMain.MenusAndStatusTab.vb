@@ -69,7 +69,6 @@ Partial Public Class frmMain
             ' seconds, which bounds the loop.
             For i As Integer = 1 To intStoTM
                 If intStoTM Mod i = 0 Then
-
                     cmbAvrgTm.Items.Add(i)
                 End If
             Next
@@ -723,8 +722,7 @@ Partial Public Class frmMain
         ' which resets the count to 0 so a new session can start.
         If mClientCnt = 0 Then
             Try
-                cli = New Client(txtRemoteHostName.Text, txtDatabasePath.Text, nudRemPort.Value.ToString,
- "CL28", txtGroupName.Text, txtGroupKey.Text, False, True, True)
+                cli = New Client(txtRemoteHostName.Text, txtDatabasePath.Text, nudRemPort.Value.ToString, "CL28", txtGroupName.Text, txtGroupKey.Text, False, True, True)
                 mClientCnt = 1
             Catch ex As Exception
                 ' If the constructor fails, the count stays at 0 and the form stays enabled.

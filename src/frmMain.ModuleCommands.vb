@@ -189,7 +189,6 @@ Partial Public Class frmMain
             If SerialPort1.IsOpen Then tsmiRead_Click(Nothing, Nothing)
         End Try
 OUT:
-
         pnlBase.Enabled = True
         Cursor = Cursors.Default
     End Sub

@@ -242,7 +242,6 @@ goExit:
                 regBase1 = regUsbBoard.OpenSubKey(frmUsbAvailable.colUsbAvailable(1))
                 regBase2 = regBase1.OpenSubKey("Device Parameters")
                 strSelectedPort = regBase2.GetValue("PortName").ToString
-
             Else
                 If frmUsbAvailable.ShowDialog = Windows.Forms.DialogResult.OK Then
                     strSelectedPort = frmUsbAvailable.portName

@@ -195,7 +195,6 @@ Public Class frmRTC
             Case Keys.Enter
                 ' Enter writes the current value just as the Write button does.
                 btnWrite_Click(sender, e)
-
                 btnWrite.Focus()
         End Select
     End Sub
